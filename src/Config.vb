@@ -4,7 +4,7 @@ Public Class Config
     Private Sub Config_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'SET LOCATION
-        Me.Location = New System.Drawing.Point(FrmJBOX.Left + FrmJBOX.Width - Me.Width, FrmJBOX.Top)
+        Me.Location = New System.Drawing.Point(CalibrationForm.Left + CalibrationForm.Width - Me.Width, CalibrationForm.Top)
         ' Runs before the visibility settings, so a hidden button still carries the right colour
         ' if it is shown later.
         Color_Protocoll()
@@ -139,7 +139,7 @@ Public Class Config
         End Select
 
         ' Called on every click, including one that changed nothing.
-        FrmJBOX.Set_Baud_Layer()
+        CalibrationForm.Set_Baud_Layer()
 
     End Sub
 
