@@ -168,6 +168,10 @@ Partial Public Class CalibrationForm
         test_version6 = "PDT419"
         Try
 
+            ' Timer1 is held stopped during the start-up wait and exchange on the port, so no
+            ' poll runs on the port before it is set. It is restarted on both the success path
+            ' and the Catch path.
+            Timer1.Stop()
             Variabili.timeout_com = 3
             Timer2.Start()
             ' Busy-waits while pumping messages until something else brings timeout_com from 3
@@ -189,9 +193,6 @@ Partial Public Class CalibrationForm
             SerialPort1.Encoding = System.Text.Encoding.GetEncoding(1252)
 
 
-            ' Timer1 is held stopped during the start-up exchange on the port. It is restarted
-            ' on both the success path and the Catch path.
-            Timer1.Stop()
             If SerialPort1.IsOpen = False Then
                 SerialPort1.Open()
             End If

@@ -1,0 +1,123 @@
+Imports System.Collections.Concurrent
+Imports System.IO
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Windows Forms under Mono keeps a window's messages on the thread that made it, so every test
+''' runs its form work here, on one thread, one test at a time. While a test pumps messages, a
+''' timer closes each message box (keeping its text in Messages) and answers a file dialog with
+''' FileAnswer.
+''' </summary>
+Public Module Ui
+    Public ReadOnly DevicePort As String = If(Environment.GetEnvironmentVariable("JBOX_PORT"), "/tmp/ttyJBOX")
+    Public ReadOnly OtherModelPort As String = If(Environment.GetEnvironmentVariable("JBOX_PDT411_PORT"), "/tmp/ttyPDT411")
+    Public ReadOnly SilentPort As String = If(Environment.GetEnvironmentVariable("JBOX_SILENT_PORT"), "/tmp/ttySILENT")
+    Public ReadOnly InputFile As String = If(Environment.GetEnvironmentVariable("JBOX_INPUT"), "/tmp/jbox-input.txt")
+    Public ReadOnly Messages As New List(Of String)
+    Public FileAnswer As String
+
+    Private ReadOnly Jobs As New BlockingCollection(Of Action)
+    Private ReadOnly Worker As Thread = StartWorker()
+
+    Private Function StartWorker() As Thread
+        Dim uiThread As New Thread(Sub()
+                                       Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+                                       AddHandler closer.Tick, AddressOf AnswerDialogs
+                                       closer.Start()
+                                       For Each job In Jobs.GetConsumingEnumerable()
+                                           job()
+                                       Next
+                                   End Sub)
+        uiThread.IsBackground = True
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.Start()
+        Return uiThread
+    End Function
+
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each open In Application.OpenForms.Cast(Of Form)().ToList()
+            Dim kind = open.GetType().FullName
+            If kind.EndsWith("MessageBoxForm") Then
+                SyncLock Messages
+                    Messages.Add(CStr(open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(open)))
+                End SyncLock
+                open.Close()
+            ElseIf kind.EndsWith("DialogForm") Then
+                Dim nameBox = open.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown)
+                nameBox.Text = FileAnswer
+                open.Controls.OfType(Of Button)().First(Function(button) button.Text = "Save" OrElse button.Text = "Open").PerformClick()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs a test's body on the forms thread and hands back its failure.
+    ''' </summary>
+    Public Sub Run(body As Action)
+        Dim failure As Exception = Nothing
+        Using finished As New ManualResetEventSlim()
+            Jobs.Add(Sub()
+                         Try
+                             SyncLock Messages
+                                 Messages.Clear()
+                             End SyncLock
+                             body()
+                         Catch ex As Exception
+                             failure = ex
+                         End Try
+                         finished.Set()
+                     End Sub)
+            finished.Wait()
+        End Using
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Pumps messages until the condition holds or a generous limit passes; returns the condition.
+    ''' </summary>
+    Public Function Pump(condition As Func(Of Boolean), Optional seconds As Integer = 30) As Boolean
+        Dim limit = DateTime.UtcNow.AddSeconds(seconds)
+        Do Until condition() OrElse DateTime.UtcNow > limit
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Return condition()
+    End Function
+
+    Public Function Shown(text As String) As Boolean
+        SyncLock Messages
+            Return Messages.Contains(text)
+        End SyncLock
+    End Function
+
+    Public Sub SetInput(ParamArray milliVolts As String())
+        File.WriteAllLines(InputFile, milliVolts)
+    End Sub
+
+    ''' <summary>
+    ''' Connects the way a user does: the port and 115200 baud in SelectCom, then Connect, and waits
+    ''' for the first poll.
+    ''' </summary>
+    Public Function Connect(Optional port As String = Nothing) As CalibrationForm
+        Dim selector = PWIN02.My.MyProject.Forms.SelectCom
+        selector.Show()
+        selector.ComboPort.Text = If(port, DevicePort)
+        selector.ComboBaud.SelectedIndex = 2
+        selector.ConnectButton.PerformClick()
+        Dim calibration = PWIN02.My.MyProject.Forms.CalibrationForm
+        Assert.True(Pump(Function() calibration.Peso1.Text <> ""), "no first poll")
+        Return calibration
+    End Function
+
+    ''' <summary>
+    ''' Leaves through Exit without Save, as the user does.
+    ''' </summary>
+    Public Sub Leave(calibration As CalibrationForm)
+        If calibration.IsDisposed Then Return
+        calibration.EscButton.PerformClick()
+        Pump(Function() calibration.IsDisposed)
+        SetInput("0.5", "1.0", "1.5", "2.0")
+    End Sub
+End Module
