@@ -112,6 +112,20 @@ Public Module Ui
     End Function
 
     ''' <summary>
+    ''' Runs a test's body on the forms thread between Connect and Leave.
+    ''' </summary>
+    Public Sub Connected(body As Action(Of CalibrationForm), Optional port As String = Nothing)
+        Run(Sub()
+                Dim calibration = Connect(port)
+                Try
+                    body(calibration)
+                Finally
+                    Leave(calibration)
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Leaves through Exit without Save, as the user does.
     ''' </summary>
     Public Sub Leave(calibration As CalibrationForm)

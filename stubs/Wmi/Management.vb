@@ -3,6 +3,8 @@
 ' at the Linux USB device list (/sys/bus/usb/devices, or the folder named by PWIN02_USB_DEVICES)
 ' every WithinInterval and raises __InstanceCreationEvent for an entry that appears,
 ' __InstanceDeletionEvent for one that goes and __InstanceModificationEvent for one that changes.
+' Unlike WMI, it raises them on the thread that called Start when that thread has a message loop:
+' under Mono a message box shown on another thread gets no input, so it could not be closed.
 Imports System.Collections.Generic
 Imports System.IO
 Imports System.Threading
@@ -61,6 +63,7 @@ Namespace System.Management
         Private ReadOnly _query As WqlEventQuery
         Private _timer As Timer
         Private _seen As Dictionary(Of String, DateTime)
+        Private _context As SynchronizationContext
 
         Public Sub New(scope As ManagementScope, query As WqlEventQuery)
             _query = query
@@ -83,6 +86,7 @@ Namespace System.Management
 
         Public Sub Start()
             _seen = Snapshot()
+            _context = SynchronizationContext.Current
             Dim period = If(_query.WithinInterval > TimeSpan.Zero, _query.WithinInterval, TimeSpan.FromSeconds(1))
             _timer = New Timer(AddressOf Look, Nothing, period, period)
         End Sub
@@ -96,15 +100,20 @@ Namespace System.Management
             Dim now = Snapshot()
             For Each entry In now
                 If Not _seen.ContainsKey(entry.Key) Then
-                    RaiseEvent EventArrived(Me, New EventArrivedEventArgs("__InstanceCreationEvent"))
+                    Raise("__InstanceCreationEvent")
                 ElseIf _seen(entry.Key) <> entry.Value Then
-                    RaiseEvent EventArrived(Me, New EventArrivedEventArgs("__InstanceModificationEvent"))
+                    Raise("__InstanceModificationEvent")
                 End If
             Next
             For Each entry In _seen.Keys
-                If Not now.ContainsKey(entry) Then RaiseEvent EventArrived(Me, New EventArrivedEventArgs("__InstanceDeletionEvent"))
+                If Not now.ContainsKey(entry) Then Raise("__InstanceDeletionEvent")
             Next
             _seen = now
+        End Sub
+
+        Private Sub Raise(className As String)
+            Dim arrived As SendOrPostCallback = Sub(state) RaiseEvent EventArrived(Me, New EventArrivedEventArgs(className))
+            If _context Is Nothing Then arrived(Nothing) Else _context.Post(arrived, Nothing)
         End Sub
     End Class
 
