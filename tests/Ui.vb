@@ -1,7 +1,3 @@
-Imports System.Collections.Concurrent
-Imports System.IO
-Imports System.Threading
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>

@@ -4,9 +4,6 @@
 ' input, in mV/V, is read again from a text file (one value a line, channel 1 first) whenever the
 ' readings are asked for.
 ' Usage: mono JBoxDevice.exe PORT INPUTFILE [MODEL [RELEASE]]  (default model P35001, release 12)
-Imports System.Globalization
-Imports System.IO
-Imports System.IO.Ports
 
 Module Device
 
@@ -109,7 +106,7 @@ Module Device
         Letture = ""
         For Canale = 0 To 7
             Dim MilliV As Double = 0
-            If Canale < Righe.Length AndAlso Righe(Canale).Trim() <> "" Then MilliV = Double.Parse(Righe(Canale), CultureInfo.InvariantCulture)
+            If Canale < Righe.Length Then MilliV = Val(Righe(Canale))
             Dim Valore As Long
             If Math.Abs(MilliV * PUNTI_MV) > PUNTI_MAX Then
                 Valore = SOVRACCARICO

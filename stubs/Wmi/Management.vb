@@ -5,9 +5,6 @@
 ' __InstanceDeletionEvent for one that goes and __InstanceModificationEvent for one that changes.
 ' Unlike WMI, it raises them on the thread that called Start when that thread has a message loop:
 ' under Mono a message box shown on another thread gets no input, so it could not be closed.
-Imports System.Collections.Generic
-Imports System.IO
-Imports System.Threading
 
 Namespace System.Management
 
