@@ -9,11 +9,11 @@ Module Protocollo
 
     ''' <summary>
     ''' Sends one command the way TaraDefault does and returns the data of an accepted reply,
-    ''' without its checksum when ConDati is True. A refused reply returns Nothing at once; no reply,
+    ''' without its checksum ("" for a plain acceptance). A refused reply returns Nothing at once; no reply,
     ''' a bad checksum or a closed port are tried again, seven times in all, and then end with
     ''' Testo_ErrCom or Testo_ErrPort, unless Silenzioso is True, as for the polling reads.
     ''' </summary>
-    Private Function Scambia(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Comando As String, ByVal ConDati As Boolean, ByVal Silenzioso As Boolean) As String
+    Private Function Scambia(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Comando As String, ByVal Silenzioso As Boolean) As String
         Dim Rispo As String
         Dim ParteA As Char
         Dim Dati As String
@@ -41,7 +41,7 @@ Module Protocollo
                 If ParteA = Chr(&H4) And Len(Rispo) >= 3 Then
                     If Mid(Rispo, 2, 1) <> Chr(&H6) Then Return Nothing 'valore rifiutato
                     Dati = Mid(Rispo, 3, Len(Rispo) - 3)
-                    If Not ConDati Then Return Dati
+                    If Dati = "" Then Return Dati
                     If Len(Dati) >= 2 AndAlso Hex_To_Dec(Right(Dati, 2)) = Check_sum(Left(Dati, Len(Dati) - 2)) Then
                         Return Left(Dati, Len(Dati) - 2)
                     End If
@@ -71,7 +71,7 @@ Module Protocollo
     End Function
 
     Public Function Leggi_versione(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As String
-        Leggi_versione = Scambia(PortSerial, Tempo, "V", True, False)
+        Leggi_versione = Scambia(PortSerial, Tempo, "V", False)
         If Leggi_versione Is Nothing Then Leggi_versione = ""
     End Function
 
@@ -80,7 +80,7 @@ Module Protocollo
     ''' index, address, Com2 baud index, fieldbus protocol, compatibility and filter type.
     ''' </summary>
     Public Function Leggi_dati_imp(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Dim Dati As String = Scambia(PortSerial, Tempo, "D", True, False)
+        Dim Dati As String = Scambia(PortSerial, Tempo, "D", False)
         If Len(Dati) < 18 Then Return False
         Variabili.numCanali_Read = Hex_To_Dec(Mid(Dati, 1, 2))
         Variabili.OutputRate_Read = Hex_To_Dec(Mid(Dati, 3, 2))
@@ -97,7 +97,7 @@ Module Protocollo
     End Function
 
     Public Function Leggi_Format(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Dim Dati As String = Scambia(PortSerial, Tempo, "F", True, False)
+        Dim Dati As String = Scambia(PortSerial, Tempo, "F", False)
         If Len(Dati) < 2 Then Return False
         Variabili.FormatCom2_Read = Hex_To_Dec(Dati)
         Return True
@@ -108,7 +108,7 @@ Module Protocollo
     ''' 1 points, 2 mV/V in millionths.
     ''' </summary>
     Public Function Leggi_valori(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Dim Dati As String = Scambia(PortSerial, Tempo, "W" & Variabili.flag_leggi_dati, True, True)
+        Dim Dati As String = Scambia(PortSerial, Tempo, "W" & Variabili.flag_leggi_dati, True)
         Dim Valore As Long
         If Len(Dati) < 64 Then Return False
         For Canale = 0 To 7
@@ -135,7 +135,7 @@ Module Protocollo
     End Function
 
     Public Function Leggi_Mem(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As String
-        Dim Dati As String = Scambia(PortSerial, Tempo, "M", True, True)
+        Dim Dati As String = Scambia(PortSerial, Tempo, "M", True)
         If Len(Dati) < 2 Then Return ""
         Return CStr(Hex_To_Dec(Dati))
     End Function
