@@ -478,12 +478,12 @@ Partial Public Class CalibrationForm
 
     End Sub
 
-    Private Sub ComboBoxCh_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxCh_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxCh.SelectedIndexChanged
         Try
-            ' Index 8 means all channels. Other indices are labelled as index + 2, so index 0
-            ' shows "Channel 2".
+            ' Index 8 means all channels. Indices 0 to 7 are channels 1 to 8, so index 0 shows
+            ' "Channel 1".
             If Me.ComboBoxCh.SelectedIndex <> 8 Then
-                Me.LabelChan.Text = "Channel: " + Str(Me.ComboBoxCh.SelectedIndex + 2)
+                Me.LabelChan.Text = "Channel: " + Str(Me.ComboBoxCh.SelectedIndex + 1)
             Else
                 Me.LabelChan.Text = "Channel: All"
             End If

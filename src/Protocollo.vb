@@ -141,99 +141,165 @@ Module Protocollo
     End Function
 
     '-----------------------------------------------------------------
-    ' Impostazioni, taratura, salvataggio e boot: completati dalle rispettive attività.
+    ' Impostazioni, taratura, salvataggio e boot
     '-----------------------------------------------------------------
 
+    ''' <summary>
+    ''' Sends a command with its data in hex and the data's checksum; True when the device accepts it.
+    ''' </summary>
+    Private Function Imposta(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Comando As String, ByVal Dati As String) As Boolean
+        Return Scambia(PortSerial, Tempo, Comando & Dati & Dec_To_Hex(Check_sum(Dati), 1), False) IsNot Nothing
+    End Function
+
     Public Function Imp_canali(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Canali As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "C", Dec_To_Hex(Canali, 1))
     End Function
 
     Public Function Imp_rate(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Indice As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "R", Dec_To_Hex(Indice, 1))
     End Function
 
     Public Function Imp_filter(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Filtro As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "L", Dec_To_Hex(Filtro, 1))
     End Function
 
     Public Function Imp_valdiv(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Indice As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "U", Dec_To_Hex(Indice, 1))
     End Function
 
     Public Function Imp_Addr(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Indirizzo As Object) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "A", Dec_To_Hex(Val(Indirizzo), 2))
     End Function
 
     Public Function Imp_Baud(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Indice As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "B", Dec_To_Hex(Indice, 1))
     End Function
 
+    ''' <summary>
+    ''' Sets the Com2 format; once the device takes it, it is also the format the form goes back to.
+    ''' </summary>
     Public Function Imp_Formato(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Indice As Byte) As Boolean
-        Return False
+        If Not Imposta(PortSerial, Tempo, "T", Dec_To_Hex(Indice, 1)) Then Return False
+        Variabili.FormatoCom2 = Indice
+        Variabili.FormatCom2_Read = Indice
+        Return True
     End Function
 
     Public Function Imp_Compatib(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Indice As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "K0", Dec_To_Hex(Indice, 1))
     End Function
 
     Public Function Imp_Asci_485(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Indice As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "K1", Dec_To_Hex(Indice, 1))
     End Function
 
     Public Function Imp_Protoc(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Fieldbus As Object) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "P", Dec_To_Hex(Fieldbus, 1))
     End Function
 
+    ''' <summary>
+    ''' Sends AddrIP1 to AddrIP4 and Musk1 to Musk4, two bytes each.
+    ''' </summary>
     Public Function Imp_AddrIP(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "I1", Dec_To_Hex(Variabili.AddrIP1, 2) & Dec_To_Hex(Variabili.AddrIP2, 2) & Dec_To_Hex(Variabili.AddrIP3, 2) & Dec_To_Hex(Variabili.AddrIP4, 2) &
+                       Dec_To_Hex(Variabili.Musk1, 2) & Dec_To_Hex(Variabili.Musk2, 2) & Dec_To_Hex(Variabili.Musk3, 2) & Dec_To_Hex(Variabili.Musk4, 2))
     End Function
 
+    ''' <summary>
+    ''' Reads the IP address and the mask, one byte each part, into AddrIP1 to AddrIP4 and Musk1 to Musk4.
+    ''' </summary>
     Public Function Read_AddrIP(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Return False
+        Dim Dati As String = Scambia(PortSerial, Tempo, "I0", False)
+        If Len(Dati) < 16 Then Return False
+        Variabili.AddrIP1 = Hex_To_Dec(Mid(Dati, 1, 2))
+        Variabili.AddrIP2 = Hex_To_Dec(Mid(Dati, 3, 2))
+        Variabili.AddrIP3 = Hex_To_Dec(Mid(Dati, 5, 2))
+        Variabili.AddrIP4 = Hex_To_Dec(Mid(Dati, 7, 2))
+        Variabili.Musk1 = Hex_To_Dec(Mid(Dati, 9, 2))
+        Variabili.Musk2 = Hex_To_Dec(Mid(Dati, 11, 2))
+        Variabili.Musk3 = Hex_To_Dec(Mid(Dati, 13, 2))
+        Variabili.Musk4 = Hex_To_Dec(Mid(Dati, 15, 2))
+        Return True
     End Function
 
     Public Function Imp_Dimensioni(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Dim_Input As Byte, ByVal Dim_Output As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "E1", Dec_To_Hex(Dim_Input, 1) & Dec_To_Hex(Dim_Output, 1))
     End Function
 
+    ''' <summary>
+    ''' Reads the sizes of the fieldbus input and output areas into Input_Dim and Output_Dim.
+    ''' </summary>
     Public Function Read_Dimens(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Return False
+        Dim Dati As String = Scambia(PortSerial, Tempo, "E0", False)
+        If Len(Dati) < 4 Then Return False
+        Variabili.Input_Dim = Hex_To_Dec(Mid(Dati, 1, 2))
+        Variabili.Output_Dim = Hex_To_Dec(Mid(Dati, 3, 2))
+        Return True
     End Function
 
+    ''' <summary>
+    ''' Clears the device's counter of saves performed.
+    ''' </summary>
     Public Function Azzera(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "X", "")
     End Function
 
+    ''' <summary>
+    ''' Dead-weight zero: the present input of channel Canale (0 to 7, 8 all) becomes its zero.
+    ''' </summary>
     Public Function TaraZero(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Canale As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "Z0", Dec_To_Hex(Canale, 1))
     End Function
 
+    ''' <summary>
+    ''' Dead-weight full scale: the present input of channel Canale (0 to 7, 8 all) is to read the
+    ''' known weight Peso, sent in display divisions.
+    ''' </summary>
     Public Function TaraSpan(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Canale As Byte, ByVal Peso As String) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "Z1", Dec_To_Hex(Canale, 1) & Dec_To_Hex(Math.Round(Val(Peso) / Variabili.DisplayDiv_Read), 4))
     End Function
 
+    ''' <summary>
+    ''' Stores the zero of cell Canale (1 to 8) in the device's non-volatile memory.
+    ''' </summary>
     Public Function SaveZero(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Canale As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "Y0", Dec_To_Hex(Canale, 1))
     End Function
 
+    ''' <summary>
+    ''' Stores the span of cell Canale (1 to 8) in the device's non-volatile memory.
+    ''' </summary>
     Public Function SaveSpan(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Canale As Byte) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "Y1", Dec_To_Hex(Canale, 1))
     End Function
 
+    ''' <summary>
+    ''' Data-sheet zero of channel Canale (1 to 8) in mV/V, sent in millionths.
+    ''' </summary>
     Public Function Taratura_Sheet_Zero(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Canale As Object, ByVal Zero As Double) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "Q0", Dec_To_Hex(Canale, 1) & Dec_To_Hex(Math.Round(Zero * 1000000), 4))
     End Function
 
+    ''' <summary>
+    ''' Data-sheet span of channel Canale (1 to 8): MilliV, the mV/V at full scale in millionths, and
+    ''' the capacity.
+    ''' </summary>
     Public Function Taratura_Sheet_Span(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Canale As Object, ByVal MilliV As Object, ByVal Capac As Double) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "Q1", Dec_To_Hex(Canale, 1) & Dec_To_Hex(Math.Round(MilliV), 4) & Dec_To_Hex(Math.Round(Capac), 4))
     End Function
 
+    ''' <summary>
+    ''' Saves the configuration in the device's memory, which counts it among the saves performed.
+    ''' </summary>
     Public Function Save_Dati(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "S", "")
     End Function
 
+    ''' <summary>
+    ''' Puts the device in boot mode, where it takes a firmware file (see Program).
+    ''' </summary>
     Public Function Go_Boot(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Return False
+        Return Imposta(PortSerial, Tempo, "G", "")
     End Function
 
 End Module

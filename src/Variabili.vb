@@ -564,4 +564,18 @@ Module Variabili
 
     End Function
 
+    '---------------------------------------------------
+    'Conversione da Decimale a Esadecimale
+    '---------------------------------------------------
+    ''' <summary>
+    ''' The converse of Hex_To_Dec: Bytes bytes of the value, low byte first, two hex digits each,
+    ''' so 13330 with two bytes gives "1234". A negative value gives its two's complement.
+    ''' </summary>
+    Function Dec_To_Hex(ByVal Valore As Long, ByVal Bytes As Integer) As String
+        Dec_To_Hex = ""
+        For Indice = 0 To Bytes - 1
+            Dec_To_Hex &= Right("0" & Hex((Valore >> (8 * Indice)) And 255), 2)
+        Next
+    End Function
+
 End Module

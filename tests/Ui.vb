@@ -3,8 +3,8 @@
 ''' <summary>
 ''' Windows Forms under Mono keeps a window's messages on the thread that made it, so every test
 ''' runs its form work here, on one thread, one test at a time. While a test pumps messages, a
-''' timer closes each message box (keeping its text in Messages) and answers a file dialog with
-''' FileAnswer.
+''' timer closes each message box (keeping its text in Messages, answering Yes where it asks) and
+''' answers a file dialog with FileAnswer.
 ''' </summary>
 Public Module Ui
     Public ReadOnly DevicePort As String = If(Environment.GetEnvironmentVariable("JBOX_PORT"), "/tmp/ttyJBOX")
@@ -39,7 +39,8 @@ Public Module Ui
                 SyncLock Messages
                     Messages.Add(CStr(open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(open)))
                 End SyncLock
-                open.Close()
+                Dim yes = open.Controls.OfType(Of Button)().FirstOrDefault(Function(button) button.Text = "Yes")
+                If yes IsNot Nothing Then yes.PerformClick() Else open.Close()
             ElseIf kind.EndsWith("DialogForm") Then
                 Dim nameBox = open.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown)
                 nameBox.Text = FileAnswer
@@ -108,7 +109,8 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' Runs a test's body on the forms thread between Connect and Leave.
+    ''' Runs a test's body on the forms thread between Connect and Leave, and puts a device that
+    ''' answers back as it started, connecting again if the body left the calibration window.
     ''' </summary>
     Public Sub Connected(body As Action(Of CalibrationForm), Optional port As String = Nothing)
         Run(Sub()
@@ -116,9 +118,56 @@ Public Module Ui
                 Try
                     body(calibration)
                 Finally
+                    If port <> SilentPort Then
+                        If calibration.IsDisposed Then calibration = Connect(port)
+                        Restore(calibration)
+                    End If
                     Leave(calibration)
                 End Try
             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a button of the program and waits until Timer1_Tick has carried out the operation it
+    ''' posted.
+    ''' </summary>
+    Public Sub Operate(button As Button)
+        button.PerformClick()
+        Assert.True(Pump(Function() Variabili.flag_operazione = 0), "operation not carried out")
+    End Sub
+
+    ''' <summary>
+    ''' Talks to the device between two polls, through the calibration window's port.
+    ''' </summary>
+    Public Function Between(calibration As CalibrationForm, talk As Func(Of IO.Ports.SerialPort, System.Windows.Forms.Timer, Boolean)) As Boolean
+        calibration.Timer1.Stop()
+        Try
+            Return talk(calibration.SerialPort1, calibration.Timer2)
+        Finally
+            calibration.Timer1.Start()
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Reads the device's settings and format again into Variabili's _Read values.
+    ''' </summary>
+    Public Sub ReadBack(calibration As CalibrationForm)
+        Assert.True(Between(calibration, Function(port, tick) Protocollo.Leggi_dati_imp(port, tick) And Protocollo.Leggi_Format(port, tick)))
+    End Sub
+
+    Private Sub Restore(calibration As CalibrationForm)
+        Assert.True(Between(calibration, Function(port, tick)
+                                              Dim back = Protocollo.Imp_canali(port, tick, 4) And Protocollo.Imp_rate(port, tick, 1) And
+                                                  Protocollo.Imp_filter(port, tick, 3) And Protocollo.Imp_valdiv(port, tick, 12) And
+                                                  Protocollo.Imp_Addr(port, tick, 1) And Protocollo.Imp_Baud(port, tick, 0) And
+                                                  Protocollo.Imp_Formato(port, tick, 0) And Protocollo.Imp_Compatib(port, tick, 0) And
+                                                  Protocollo.Imp_Protoc(port, tick, 2) And Protocollo.Azzera(port, tick)
+                                              For channel = 1 To 8
+                                                  back = back And Protocollo.Taratura_Sheet_Zero(port, tick, channel, 0) And
+                                                      Protocollo.Taratura_Sheet_Span(port, tick, channel, 2000000, 200000)
+                                              Next
+                                              Return back
+                                          End Function), "device not restored")
     End Sub
 
     ''' <summary>
