@@ -132,6 +132,7 @@ Public Module Ui
     ''' posted.
     ''' </summary>
     Public Sub Operate(button As Button)
+        Assert.True(button.CanSelect, button.Name & " cannot be clicked")
         button.PerformClick()
         Assert.True(Pump(Function() Variabili.flag_operazione = 0), "operation not carried out")
     End Sub
