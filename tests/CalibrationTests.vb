@@ -5,14 +5,7 @@
 Public Class CalibrationTests
 
     Private Shared Function DeadWeight(calibration As CalibrationForm, channel As Integer) As CalibrationForm
-        calibration.EnableButton.PerformClick()
-        calibration.ComboBoxCh.SelectedIndex = channel
-        Return calibration
-    End Function
-
-    Private Shared Function DataSheet(calibration As CalibrationForm) As CalibrationForm
-        calibration.EnableButton.PerformClick()
-        calibration.TabTaratura.SelectedTab = calibration.Datasheet
+        Enabled(calibration).ComboBoxCh.SelectedIndex = channel
         Return calibration
     End Function
 
@@ -59,7 +52,7 @@ Public Class CalibrationTests
     Public Sub Data_sheet_calibration_reads_the_input_against_the_sheet()
         SetInput("1.0", "1.0", "1.5", "2.0")
         Connected(Sub(calibration)
-                      DataSheet(calibration)
+                      Enabled(calibration, calibration.Datasheet)
                       calibration.TextCapac1.Text = "200000"
                       calibration.TextmVFS1.Text = "2"
                       calibration.TextZero1.Text = "0"
@@ -93,7 +86,7 @@ Public Class CalibrationTests
     Public Sub Default_fills_the_sheet_and_the_35001_family_calibrates_every_channel_alike()
         SetInput("0.5", "1.0", "1.5", "2.0")
         Connected(Sub(calibration)
-                      Operate(DataSheet(calibration).Button1)
+                      Operate(Enabled(calibration, calibration.Datasheet).Button1)
                       Assert.Equal("-0.5000", calibration.TextZero8.Text)
                       Assert.True(Pump(Function() calibration.Peso1.Text = "100000"))
                       Assert.Equal("250000", calibration.Peso4.Text)
@@ -103,19 +96,15 @@ Public Class CalibrationTests
     <Fact>
     Public Sub The_service_dialog_saves_a_cell_zero_and_span_and_marks_their_buttons()
         Connected(Sub(calibration)
-                      Dim service = PWIN02.My.MyProject.Forms.Config
-                      service.Show()
-                      Try
-                          Operate(service.ButtonZero2)
-                          Operate(service.ButtonSpan3)
-                          Assert.Equal(Color.FromArgb(100, 150, 201), service.ButtonZero2.BackColor)
-                          Assert.Equal(Color.FromArgb(100, 150, 201), service.ButtonSpan3.BackColor)
-                          Assert.Equal(Color.FromArgb(0, 0, 0), service.ButtonZero1.BackColor)
-                          Operate(service.ButtonZero5)
-                          Assert.Equal(Color.Gainsboro, service.ButtonZero5.BackColor)
-                      Finally
-                          service.Close()
-                      End Try
+                      InService(Sub(service)
+                                    Operate(service.ButtonZero2)
+                                    Operate(service.ButtonSpan3)
+                                    Assert.Equal(Color.FromArgb(100, 150, 201), service.ButtonZero2.BackColor)
+                                    Assert.Equal(Color.FromArgb(100, 150, 201), service.ButtonSpan3.BackColor)
+                                    Assert.Equal(Color.FromArgb(0, 0, 0), service.ButtonZero1.BackColor)
+                                    Operate(service.ButtonZero5)
+                                    Assert.Equal(Color.Gainsboro, service.ButtonZero5.BackColor)
+                                End Sub)
                       Assert.True(Pump(Function() calibration.TextBoxMem.Text = "Saves performed: 2"))
                   End Sub)
     End Sub

@@ -7,18 +7,12 @@ Public Class FilesTests
 
     Private Shared ReadOnly ConfigFile As String = Path.Combine(Path.GetTempPath(), "pwin02-config.txt")
 
-    Private Shared Function SaveTab(calibration As CalibrationForm) As CalibrationForm
-        calibration.EnableButton.PerformClick()
-        calibration.TabTaratura.SelectedTab = calibration.SaveCal
-        Return calibration
-    End Function
-
     <Fact>
     Public Sub A_saved_configuration_file_loads_back_into_a_changed_device()
         File.Delete(ConfigFile)
         SetInput("1.0", "1.0", "1.5", "2.0")
         Connected(Sub(calibration)
-                      SaveTab(calibration).TextCapac1.Text = "100000"
+                      Enabled(calibration, calibration.SaveCal).TextCapac1.Text = "100000"
                       calibration.TextmVFS1.Text = "2.5"
                       calibration.TextZero1.Text = "0.5"
                       FileAnswer = ConfigFile
@@ -53,17 +47,11 @@ Public Class FilesTests
     <Fact>
     Public Sub End_and_the_service_dialogs_save_each_count_one_save_and_End_locks_the_panel()
         Connected(Sub(calibration)
-                      Assert.True(SaveTab(calibration).SetChButton.Visible)
+                      Assert.True(Enabled(calibration, calibration.SaveCal).SetChButton.Visible)
                       Operate(calibration.FineButton)
                       Assert.False(calibration.SetChButton.Visible)
                       Assert.True(Pump(Function() calibration.TextBoxMem.Text = "Saves performed: 1"))
-                      Dim service = PWIN02.My.MyProject.Forms.Config
-                      service.Show()
-                      Try
-                          Operate(service.Button8)
-                      Finally
-                          service.Close()
-                      End Try
+                      InService(Sub(service) Operate(service.Button8))
                       Assert.True(Pump(Function() calibration.TextBoxMem.Text = "Saves performed: 2"))
                   End Sub)
     End Sub

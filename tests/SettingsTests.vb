@@ -4,25 +4,6 @@
 ''' </summary>
 Public Class SettingsTests
 
-    Private Shared Function Enabled(calibration As CalibrationForm) As CalibrationForm
-        calibration.EnableButton.PerformClick()
-        Return calibration
-    End Function
-
-    ''' <summary>
-    ''' Chooses a fieldbus in the service dialog as a user does; the dialog is opened directly, as
-    ''' its service file is not shipped.
-    ''' </summary>
-    Private Shared Sub ChooseFieldbus(button As Func(Of Config, Button))
-        Dim service = PWIN02.My.MyProject.Forms.Config
-        service.Show()
-        Try
-            Operate(button(service))
-        Finally
-            service.Close()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub Set_channels_is_written_and_the_form_shows_the_new_count()
         Connected(Sub(calibration)
@@ -96,7 +77,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub The_service_dialog_sets_the_fieldbus_and_the_baud_list_follows_it()
         Connected(Sub(calibration)
-                      ChooseFieldbus(Function(service) service.DeviceButt)
+                      InService(Sub(service) Operate(service.DeviceButt))
                       Assert.True(Shown(Variabili.SetProtoc_OK))
                       ReadBack(calibration)
                       Assert.Equal(1L, Variabili.Protoc_Read)
@@ -108,7 +89,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub IP_and_mask_are_programmed_and_read_back_on_Ethernet_IP()
         Connected(Sub(calibration)
-                      ChooseFieldbus(Function(service) service.Butt_Ethernet)
+                      InService(Sub(service) Operate(service.Butt_Ethernet))
                       Assert.True(Pump(Function() calibration.Butt_ProgIP.Visible))
                       Dim boxes = {calibration.BoxIP1, calibration.BoxIP2, calibration.BoxIP3, calibration.BoxIP4, calibration.BoxMusk1, calibration.BoxMusk2, calibration.BoxMusk3, calibration.BoxMusk4}
                       Dim typed = {"10", "1", "2", "7", "255", "255", "0", "0"}
@@ -130,7 +111,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub Data_area_dimensions_are_programmed_and_read_back()
         Connected(Sub(calibration)
-                      ChooseFieldbus(Function(service) service.Butt_Ethernet)
+                      InService(Sub(service) Operate(service.Butt_Ethernet))
                       Assert.True(Pump(Function() calibration.Butt_Prog_Area.Visible))
                       calibration.ComboIN_Area.SelectedIndex = 3
                       calibration.ComboOUT_Area.SelectedIndex = 1
@@ -149,13 +130,7 @@ Public Class SettingsTests
         Connected(Sub(calibration)
                       Assert.True(Between(calibration, Function(port, tick) Protocollo.Save_Dati(port, tick)))
                       Assert.True(Pump(Function() calibration.TextBoxMem.Text = "Saves performed: 1"))
-                      Dim service = PWIN02.My.MyProject.Forms.Config
-                      service.Show()
-                      Try
-                          Operate(service.Button_Reset)
-                      Finally
-                          service.Close()
-                      End Try
+                      InService(Sub(service) Operate(service.Button_Reset))
                       Assert.True(Shown(Variabili.AzzeraCont) And Shown(Variabili.Azzerato))
                       Assert.True(Pump(Function() calibration.TextBoxMem.Text = "Saves performed: 0"))
                   End Sub)

@@ -138,6 +138,29 @@ Public Module Ui
     End Sub
 
     ''' <summary>
+    ''' Enable Setting Pannel, then the calibration tab named, if any.
+    ''' </summary>
+    Public Function Enabled(calibration As CalibrationForm, Optional page As TabPage = Nothing) As CalibrationForm
+        calibration.EnableButton.PerformClick()
+        If page IsNot Nothing Then calibration.TabTaratura.SelectedTab = page
+        Return calibration
+    End Function
+
+    ''' <summary>
+    ''' Works in the service dialog as a user does, then closes it; the dialog is opened directly,
+    ''' as its service file is not shipped.
+    ''' </summary>
+    Public Sub InService(body As Action(Of Config))
+        Dim service = PWIN02.My.MyProject.Forms.Config
+        service.Show()
+        Try
+            body(service)
+        Finally
+            service.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Talks to the device between two polls, through the calibration window's port.
     ''' </summary>
     Public Function Between(calibration As CalibrationForm, talk As Func(Of IO.Ports.SerialPort, System.Windows.Forms.Timer, Boolean)) As Boolean
