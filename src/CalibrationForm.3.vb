@@ -275,13 +275,15 @@ Partial Public Class CalibrationForm
     ''' </summary>
     Public Sub Set_Baud_Layer()
 
-        ' This branch shows the baud controls but leaves Label15, SetFormat and ComboFormat
-        ' untouched. If an earlier call under program 35001 with Protoc 2 showed them, they stay
-        ' visible.
+        ' This branch shows the baud controls and hides the format controls, which an earlier
+        ' call under program 35001 with Protoc 2 may have shown.
         If (Protoc = 1) Or (Protoc = 3) Or (Num_Programma = 11) Then
             Me.ComboBaud.Visible = True
             Me.SetBaud.Visible = True
             Me.Label17.Visible = True
+            Me.Label15.Visible = False
+            Me.SetFormat.Visible = False
+            Me.ComboFormat.Visible = False
 
         ElseIf Num_Programma = 35001 And Protoc = 2 Then
             ' Only program 35001 with Protoc 2 shows the format controls as well as the baud
@@ -419,9 +421,9 @@ Partial Public Class CalibrationForm
             If Protoc = 1 And BaudCom2 > 2 Then
                 BaudCom2 = 0
             End If
-            ' The limit of 8 matches the nine-entry list of programs 15 and 35001, which uses
-            ' indexes 0 to 8.
-            If Protoc = 3 And BaudCom2 > 8 Then
+            ' The limit is the last index of the list just filled: 8 for the nine-entry list of
+            ' programs 15 and 35001, less for program 18, other programs and 9600 baud.
+            If Protoc = 3 And BaudCom2 > Me.ComboBaud.Items.Count - 1 Then
                 BaudCom2 = 0
             End If
             ' SelectedIndex accepts only -1 up to the item count minus one. A value past the end

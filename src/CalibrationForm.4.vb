@@ -33,8 +33,7 @@ Partial Public Class CalibrationForm
                     ElseIf Variabili.Protoc = 0 Then
                         PanelDim.Visible = True
                     Else
-                        If Variabili.Num_Programma = 35002 Then PanelEthernet.Visible = True
-                        PanelEthernet.Visible = False
+                        If Variabili.Num_Programma = 35002 Then PanelEthernet.Visible = True Else PanelEthernet.Visible = False
                         PanelDim.Visible = False
                     End If
                     If Variabili.Num_Programma = 19 Or Variabili.Num_Programma = 35001 Then
@@ -204,6 +203,10 @@ Partial Public Class CalibrationForm
                         SerialPort1.Close() 'chiusura della porta
                         Timer1.Start()
                     Catch ex As Exception
+                        ' A port that would not open, or a poll that failed, is closed and the
+                        ' next tick tries again.
+                        SerialPort1.Close()
+                        Timer1.Start()
                     End Try
 
                 Case 11
@@ -446,26 +449,26 @@ Partial Public Class CalibrationForm
                                         Config.ButtonSpan8.BackColor = Color.FromArgb(100, 150, 201)
                                 End Select
                             End If
-                        End If
-                        If Variabili.color_cliente <> 0 Then
-                            Select Case Variabili.SelectChannel
-                                Case 1
-                                    Config.ButtonSpan1.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
-                                Case 2
-                                    Config.ButtonSpan2.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
-                                Case 3
-                                    Config.ButtonSpan3.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
-                                Case 4
-                                    Config.ButtonSpan4.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
-                                Case 5
-                                    Config.ButtonSpan5.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
-                                Case 6
-                                    Config.ButtonSpan6.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
-                                Case 7
-                                    Config.ButtonSpan7.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
-                                Case 8
-                                    Config.ButtonSpan8.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
-                            End Select
+                            If Variabili.color_cliente <> 0 Then
+                                Select Case Variabili.SelectChannel
+                                    Case 1
+                                        Config.ButtonSpan1.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
+                                    Case 2
+                                        Config.ButtonSpan2.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
+                                    Case 3
+                                        Config.ButtonSpan3.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
+                                    Case 4
+                                        Config.ButtonSpan4.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
+                                    Case 5
+                                        Config.ButtonSpan5.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
+                                    Case 6
+                                        Config.ButtonSpan6.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
+                                    Case 7
+                                        Config.ButtonSpan7.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
+                                    Case 8
+                                        Config.ButtonSpan8.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
+                                End Select
+                            End If
                         End If
                     End If
                     Variabili.flag_operazione = 0
@@ -602,7 +605,7 @@ Partial Public Class CalibrationForm
                         End If
                     Else
                         If Protocollo.Leggi_dati_imp(SerialPort1, Timer2) = True Then
-                            indice_compatib = Variabili.Compatib_Read
+                            ComboBoxCmp.SelectedIndex = Variabili.Compatib_Read
                         End If
                     End If
                     Timer2.Start()
@@ -701,7 +704,9 @@ Partial Public Class CalibrationForm
                                             ' Exit Select leaves the whole Select Case on
                                             ' flag_operazione. The second pass never runs, so no
                                             ' channel count, calibration, rate or filter row
-                                            ' from the file is sent.
+                                            ' from the file is sent; polling starts again.
+                                            Variabili.flag_operazione = 0
+                                            Timer1.Start()
                                             Exit Select
                                         End If
                                     End If
@@ -1086,9 +1091,10 @@ Partial Public Class CalibrationForm
                 Case 99
             End Select
         Catch ex As Exception
-            ' Any exception that escapes a case lands here and only restarts Timer1.
-            ' flag_operazione is not cleared, so the same operation runs again on the next
-            ' tick until it succeeds or the flag is changed elsewhere.
+            ' Any exception that escapes a case is shown, its operation is dropped and Timer1
+            ' restarts, so polling goes on.
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Variabili.flag_operazione = 0
             Timer1.Start()
         End Try
 

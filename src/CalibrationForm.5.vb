@@ -128,7 +128,7 @@ Partial Public Class CalibrationForm
                 If Variabili.timeout_com <> 0 Then
                     ' The reply counts as accepted only when its second character is ACK (&H6).
                     ' Any other reply is treated as a refusal and retried.
-                    If Asc(Mid(Rispo, 2, 1)) = &H6 Then
+                    If Mid(Rispo, 2, 1) = Chr(&H6) Then
                         Return True 'stringa ricevuta
                     Else
                         If Num_Letture > 5 Then
@@ -517,10 +517,16 @@ Partial Public Class CalibrationForm
     End Sub
 
     Private Sub DelayButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelayButton.Click
-        Variabili.Delay_load = Me.TextBox2.Text
-        ' A zero delay becomes 1 ms, because Timer.Interval rejects values below 1.
-        If Variabili.Delay_load = 0 Then Variabili.Delay_load = 1
-        Me.Timer1.Interval = CInt(Variabili.Delay_load)
+        Try
+            Variabili.Delay_load = Me.TextBox2.Text
+            ' A zero delay becomes 1 ms, because Timer.Interval rejects values below 1.
+            If Variabili.Delay_load = 0 Then Variabili.Delay_load = 1
+            Me.Timer1.Interval = CInt(Variabili.Delay_load)
+        Catch ex As Exception
+            ' Text that is not a number, or a negative delay, leaves the delay as it was.
+            Variabili.Delay_load = Me.Timer1.Interval
+            Me.TextBox2.Text = Str(Variabili.Delay_load)
+        End Try
     End Sub
 
     Private Sub BootButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BootButton.Click
@@ -539,7 +545,7 @@ Partial Public Class CalibrationForm
             Variabili.FileOpen = Nothing
             OpenFile.Filter = "File Testo|*.txt"
             OpenFile.FileName = ""
-            OpenFile.InitialDirectory = AppDomain.CurrentDomain.Id
+            OpenFile.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory
             OpenFile.ShowDialog()
             Variabili.FileOpen = OpenFile.FileName
             If Variabili.FileOpen <> Nothing Then

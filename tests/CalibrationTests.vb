@@ -104,6 +104,16 @@ Public Class CalibrationTests
                                     Assert.Equal(Color.FromArgb(0, 0, 0), service.ButtonZero1.BackColor)
                                     Operate(service.ButtonZero5)
                                     Assert.Equal(Color.Gainsboro, service.ButtonZero5.BackColor)
+                                    ' With the customer's colours on, a span the device refuses
+                                    ' (a cell past its channels) leaves its button unmarked.
+                                    Assert.True(Between(calibration, Function(port, tick) Protocollo.Imp_canali(port, tick, 2)))
+                                    Variabili.color_cliente = 1
+                                    Try
+                                        Operate(service.ButtonSpan3)
+                                    Finally
+                                        Variabili.color_cliente = 0
+                                    End Try
+                                    Assert.Equal(Color.Gainsboro, service.ButtonSpan3.BackColor)
                                 End Sub)
                       Assert.True(Pump(Function() calibration.TextBoxMem.Text = "Saves performed: 2"))
                   End Sub)

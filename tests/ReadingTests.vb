@@ -47,6 +47,25 @@ Public Class ReadingTests
     End Sub
 
     <Fact>
+    Public Sub Polling_goes_on_once_a_port_that_would_not_open_is_back()
+        SetInput("0.5", "1.0", "1.5", "2.0")
+        Connected(Sub(calibration)
+                      Dim ticks = 0
+                      Dim counter As EventHandler = Sub() ticks += 1
+                      AddHandler calibration.Timer1.Tick, counter
+                      calibration.SerialPort1.PortName = DevicePort & ".unplugged"
+                      Try
+                          Assert.True(Pump(Function() ticks >= 2), "polling stopped at the port that would not open")
+                      Finally
+                          RemoveHandler calibration.Timer1.Tick, counter
+                          calibration.SerialPort1.PortName = DevicePort
+                      End Try
+                      SetInput("0.7", "1.0", "1.5", "2.0")
+                      Assert.True(Pump(Function() calibration.Peso1.Text = "70000"), calibration.Peso1.Text)
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Points_and_millivolt_modes_show_the_input_and_millivolt_hides_the_total()
         SetInput("0.5", "-1.0", "1.5", "2.0")
         Connected(Sub(calibration)
@@ -120,6 +139,10 @@ Public Class ReadingTests
                       calibration.TextBox2.Text = "450"
                       calibration.DelayButton.PerformClick()
                       Assert.Equal(450, calibration.Timer1.Interval)
+                      calibration.TextBox2.Text = "abc"
+                      calibration.DelayButton.PerformClick()
+                      Assert.Equal(450, calibration.Timer1.Interval)
+                      Assert.Equal(" 450", calibration.TextBox2.Text)
                   End Sub)
     End Sub
 
