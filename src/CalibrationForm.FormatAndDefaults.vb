@@ -7,9 +7,9 @@ Partial Public Class CalibrationForm
     Inherits System.Windows.Forms.Form
 
     Private Sub SetFormat_Click(sender As Object, e As EventArgs) Handles SetFormat.Click
-        ' Sets operation 30 and returns. No box is read or changed, so the current channel
+        ' Sets operation SET_FORMATO and returns. No box is read or changed, so the current channel
         ' values stay as they are.
-        flag_operazione = 30
+        flag_operazione = SET_FORMATO
     End Sub
 
     ''' <summary>
@@ -47,16 +47,16 @@ Partial Public Class CalibrationForm
         TextZero7.Text = "-0.5000"
         TextZero8.Text = "-0.5000"
 
-        ' Only program 35001 at release 10 or higher gets operation 31. Every other program,
-        ' and 35001 below release 10, gets 7. For example, program 35001 release 9 gives 7,
-        ' and release 10 gives 31. VB's And evaluates both sides, which costs nothing with
+        ' Only program 35001 at release 10 or higher gets TARA_DEFAULT. Every other program,
+        ' and 35001 below release 10, gets TARA_SHEET. For example, program 35001 release 9
+        ' gives TARA_SHEET, and release 10 gives TARA_DEFAULT. VB's And evaluates both sides, which costs nothing with
         ' these two plain comparisons.
         If Num_Programma = 35001 And Num_Release >= 10 Then
             ' The flag is set only after all 24 boxes hold their defaults. The handler sends
             ' nothing itself; it only leaves the operation code in flag_operazione.
-            flag_operazione = 31
+            flag_operazione = TARA_DEFAULT
         Else
-            flag_operazione = 7
+            flag_operazione = TARA_SHEET
         End If
 
 

@@ -133,7 +133,7 @@ Partial Public Class CalibrationForm
                     Else
                         If Num_Letture > 5 Then
                             MsgBox(Variabili.ErrorAzzerato, MsgBoxStyle.Critical, "")
-                            Variabili.flag_operazione = 0
+                            Variabili.flag_operazione = Variabili.LEGGI_PESO
                             Return False
                         Else
                             ' Wait another full timeout (about 0.5 s) before resending, giving the
@@ -148,7 +148,7 @@ Partial Public Class CalibrationForm
                 Else
                     If Num_Letture > 5 Then
                         MsgBox(Variabili.Testo_ErrCom, MsgBoxStyle.Critical)
-                        Variabili.flag_operazione = 0
+                        Variabili.flag_operazione = Variabili.LEGGI_PESO
                         Return False
                     Else
                         Num_Letture += 1
@@ -157,7 +157,7 @@ Partial Public Class CalibrationForm
             Else
                 If Num_Letture > 5 Then
                     MsgBox(Variabili.Testo_ErrPort, MsgBoxStyle.Critical)
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Return False
                 Else
                     Num_Letture += 1
@@ -175,18 +175,18 @@ Partial Public Class CalibrationForm
         ' TestoDisconetti exactly for the disconnect branch to run.
         If Me.DisconnectButton.Text = Variabili.TestoDisconetti Then
             Me.DisconnectButton.Text = Variabili.TestoConnetti
-            ' Request 8 asks for disconnection. Reconnecting clears the request and restarts the
+            ' DISCONNECT_OPERATION asks for disconnection. Reconnecting clears the request and restarts the
             ' Timer1 polling.
-            Variabili.flag_operazione = 8
+            Variabili.flag_operazione = Variabili.DISCONNECT_OPERATION
         Else
             Me.DisconnectButton.Text = Variabili.TestoDisconetti
-            Variabili.flag_operazione = 0
+            Variabili.flag_operazione = Variabili.LEGGI_PESO
             Me.Timer1.Start()
         End If
     End Sub
 
     Private Sub EscButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EscButton.Click
-        Variabili.flag_operazione = 9
+        Variabili.flag_operazione = Variabili.EXIT_WITHOUT_SAVE
     End Sub
 
     ''' <summary>
@@ -234,7 +234,7 @@ Partial Public Class CalibrationForm
     Private Sub SetChButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetChButton.Click
         ' Like the other request buttons, this only sets a code in flag_operazione. No device
         ' traffic happens in this handler.
-        Variabili.flag_operazione = 11
+        Variabili.flag_operazione = Variabili.SET_CANALI
     End Sub
 
     Private Sub EnableButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnableButton.Click
@@ -462,7 +462,7 @@ Partial Public Class CalibrationForm
 
     Private Sub RateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RateButton.Click
         ' A request is posted only when the chosen rate differs from the current one.
-        If Me.ComboBoxRate.SelectedIndex <> Variabili.Output_Rate Then Variabili.flag_operazione = 12
+        If Me.ComboBoxRate.SelectedIndex <> Variabili.Output_Rate Then Variabili.flag_operazione = Variabili.SET_RATE
     End Sub
 
     ''' <summary>
@@ -493,27 +493,27 @@ Partial Public Class CalibrationForm
     End Sub
 
     Private Sub FilterButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FilterButton.Click
-        Variabili.flag_operazione = 13
+        Variabili.flag_operazione = Variabili.SET_FILTER
     End Sub
 
     Private Sub ValDivButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ValDivButton.Click
-        Variabili.flag_operazione = 5
+        Variabili.flag_operazione = Variabili.SET_VALDIV
     End Sub
 
     Private Sub Zero_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Zero_button.Click
-        Variabili.flag_operazione = 1
+        Variabili.flag_operazione = Variabili.TARA_ZERO
     End Sub
 
     Private Sub FSbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FSbutton.Click
-        Variabili.flag_operazione = 2
+        Variabili.flag_operazione = Variabili.TARA_SPAN
     End Sub
 
     Private Sub CalButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalButton.Click
-        Variabili.flag_operazione = 7
+        Variabili.flag_operazione = Variabili.TARA_SHEET
     End Sub
 
     Private Sub SaveEscButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveEscButton.Click
-        Variabili.flag_operazione = 10
+        Variabili.flag_operazione = Variabili.EXIT_AND_SAVE
     End Sub
 
     Private Sub DelayButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelayButton.Click
@@ -530,7 +530,7 @@ Partial Public Class CalibrationForm
     End Sub
 
     Private Sub BootButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BootButton.Click
-        Variabili.flag_operazione = 15
+        Variabili.flag_operazione = Variabili.ENTER_BOOT
     End Sub
 
     Private Sub ZeroFSButt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZeroFSButt.Click
@@ -549,21 +549,21 @@ Partial Public Class CalibrationForm
             OpenFile.ShowDialog()
             Variabili.FileOpen = OpenFile.FileName
             If Variabili.FileOpen <> Nothing Then
-                ' The line count is reset before request 20, so loading starts from the first line
+                ' The line count is reset before LOAD_CONFIGURATION, so loading starts from the first line
                 ' of the chosen file.
                 Variabili.Numero_Righe = 0
-                Variabili.flag_operazione = 20
+                Variabili.flag_operazione = Variabili.LOAD_CONFIGURATION
             End If
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub SetBaud_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetBaud.Click
-        Variabili.flag_operazione = 18
+        Variabili.flag_operazione = Variabili.SET_BAUD
     End Sub
 
     Private Sub SetAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetAddress.Click
-        Variabili.flag_operazione = 19
+        Variabili.flag_operazione = Variabili.SET_ADDRESS
     End Sub
 
     Private Sub ComboBoxVisual_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxVisual.SelectedIndexChanged
@@ -661,12 +661,12 @@ Partial Public Class CalibrationForm
             SaveFile.SupportMultiDottedExtensions = False
             SaveFile.FileName = "Config.txt"
             ' Cancelling or giving an empty name clears any pending request instead of posting
-            ' request 21.
+            ' SAVE_TO_FILE.
             If SaveFile.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Or SaveFile.FileName = Nothing Then
-                Variabili.flag_operazione = 0
+                Variabili.flag_operazione = Variabili.LEGGI_PESO
             Else
                 Variabili.FileSave = SaveFile.FileName
-                Variabili.flag_operazione = 21  'scrive configurazione su file txt
+                Variabili.flag_operazione = Variabili.SAVE_TO_FILE  'scrive configurazione su file txt
             End If
         Catch ex As Exception
 
@@ -674,7 +674,7 @@ Partial Public Class CalibrationForm
     End Sub
 
     Private Sub FineButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FineButton.Click
-        Variabili.flag_operazione = 14
+        Variabili.flag_operazione = Variabili.SAVE_AND_END
     End Sub
 
     Private Sub ManualeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualeToolStripMenuItem.Click
@@ -692,7 +692,7 @@ Partial Public Class CalibrationForm
     End Sub
 
     Private Sub EsciToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsciToolStripMenuItem.Click
-        Variabili.flag_operazione = 9
+        Variabili.flag_operazione = Variabili.EXIT_WITHOUT_SAVE
     End Sub
 
     Private Sub EnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnglishToolStripMenuItem.Click
@@ -732,16 +732,16 @@ Partial Public Class CalibrationForm
     End Sub
 
     Private Sub Butt_ProgIP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butt_ProgIP.Click
-        Variabili.flag_operazione = 23
+        Variabili.flag_operazione = Variabili.SET_IP_MASK
     End Sub
 
     Private Sub Butt_ReadIP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butt_ReadIP.Click
-        Variabili.flag_operazione = 24
+        Variabili.flag_operazione = Variabili.READ_IP_MASK
     End Sub
 
 
     Private Sub Butt_Read_Area_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butt_Read_Area.Click
-        Variabili.flag_operazione = 27
+        Variabili.flag_operazione = Variabili.READ_DIMENSIONI
     End Sub
 
     Private Sub Butt_Prog_Area_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butt_Prog_Area.Click
@@ -749,7 +749,7 @@ Partial Public Class CalibrationForm
         ' index 3 gives 128. With no selection (index -1) the size is 0.
         Variabili.Input_Dim = ComboIN_Area.SelectedIndex * 32 + 32
         Variabili.Output_Dim = ComboOUT_Area.SelectedIndex * 32 + 32
-        Variabili.flag_operazione = 28
+        Variabili.flag_operazione = Variabili.SET_DIMENSIONI
     End Sub
 
     Private Sub FrmJBOX_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -758,7 +758,7 @@ Partial Public Class CalibrationForm
     End Sub
 
     Private Sub SetPDT404_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPDT404.Click
-        Variabili.flag_operazione = 29
+        Variabili.flag_operazione = Variabili.SET_COMPATIB
     End Sub
 
 End Class

@@ -334,7 +334,7 @@ Partial Public Class CalibrationForm
             ' is item 0.
             ComboBoxVisual.SelectedIndex = 0
             Variabili.flag_leggi_dati = 0
-            Variabili.flag_operazione = 0
+            Variabili.flag_operazione = Variabili.LEGGI_PESO
             Timer1.Start()
 
         Catch

@@ -17,12 +17,12 @@ Partial Public Class CalibrationForm
             Dim indice_filtro As Byte
             Dim indice_compatib As Byte
             Dim indice_formato As Byte
-            ' flag_operazione selects what this tick does. 0 is the normal poll; each other
+            ' flag_operazione selects what this tick does. LEGGI_PESO is the normal poll; each other
             ' value is a one-shot operation that stops Timer1 first, so no further tick starts
             ' while it runs, and then sets the flag back to 0 and restarts Timer1.
             Select Case Variabili.flag_operazione
 
-                Case 0
+                Case Variabili.LEGGI_PESO
                     'gestione timer aperto in configurazione
 
                     If Variabili.Protoc = 4 Or Variabili.Protoc = 5 Or Variabili.Protoc = 6 Then
@@ -209,7 +209,7 @@ Partial Public Class CalibrationForm
                         Timer1.Start()
                     End Try
 
-                Case 11
+                Case Variabili.SET_CANALI
                     'gestione timer impostazione canali
                     Timer1.Stop()
                     ind_ch = Val(TextChannel.Text)
@@ -223,10 +223,10 @@ Partial Public Class CalibrationForm
                         Init_Valori()
                         MsgBox(Variabili.SaveCh_OK, MsgBoxStyle.Information, Variabili.SetChannel)
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 23
+                Case Variabili.SET_IP_MASK
                     Timer1.Stop()
 
                     Variabili.AddrIP1 = BoxIP1.Text
@@ -245,9 +245,9 @@ Partial Public Class CalibrationForm
                     Else
                         MsgBox(Variabili.ErrorSalvaTCP, MsgBoxStyle.Information, Variabili.ImpostaTCP)
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
-                Case 24
+                Case Variabili.READ_IP_MASK
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()    ' apertura della porta
@@ -265,11 +265,11 @@ Partial Public Class CalibrationForm
                     Else
                         MsgBox(Variabili.ErrorReadTCP, MsgBoxStyle.Information, Variabili.LeggiTCP)
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
 
-                Case 27
+                Case Variabili.READ_DIMENSIONI
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()    ' apertura della porta
@@ -289,11 +289,11 @@ Partial Public Class CalibrationForm
                         MsgBox(Variabili.ErrorReadDim, MsgBoxStyle.Information, Variabili.LeggiDim)
 
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
 
-                Case 25
+                Case Variabili.AZZERA_CONTATORE
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()    ' apertura della porta
@@ -303,10 +303,10 @@ Partial Public Class CalibrationForm
                     Else
                         MsgBox(Variabili.ErrorAzzerato, MsgBoxStyle.Information, "")
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 12
+                Case Variabili.SET_RATE
                     'gestione timer impostazione tasso uscita
                     Timer1.Stop()
                     indice_rate = ComboBoxRate.SelectedIndex
@@ -319,10 +319,10 @@ Partial Public Class CalibrationForm
                         Variabili.OutputRate_Read = Variabili.Output_Rate
                         MsgBox(Variabili.SaveOutput, MsgBoxStyle.Information, Variabili.SetOutput)
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 13
+                Case Variabili.SET_FILTER
                     Timer1.Stop()
                     indice_filtro = Val(TextBoxFilter.Text)
                     If SerialPort1.IsOpen = False Then
@@ -331,16 +331,16 @@ Partial Public Class CalibrationForm
 
                     If (Protocollo.Imp_filter(SerialPort1, Timer2, indice_filtro) = True) Then
                         ' FiltroDigit and FiltroDigit_Read change only after the device
-                        ' accepts the filter. Case 21 writes FiltroDigit to the file, not the
+                        ' accepts the filter. SAVE_TO_FILE writes FiltroDigit to the file, not the
                         ' text box.
                         Variabili.FiltroDigit = indice_filtro
                         Variabili.FiltroDigit_Read = Variabili.FiltroDigit
                         MsgBox(Variabili.SaveFilter, MsgBoxStyle.Information, Variabili.SetFilter)
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 5
+                Case Variabili.SET_VALDIV
                     'gestione timer impostazione valore div
                     Timer1.Stop()
                     Val_div_index = ComboBoxVD.SelectedIndex
@@ -361,9 +361,9 @@ Partial Public Class CalibrationForm
                             MsgBox(Variabili.ErrorRepeat, MsgBoxStyle.Critical)
                         End If
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
-                Case 3
+                Case Variabili.SAVE_ZERO
                     'gestione timer salvataggio zero
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
@@ -417,10 +417,10 @@ Partial Public Class CalibrationForm
                             End If
                         End If
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 4
+                Case Variabili.SAVE_SPAN
                     'gestione timer salvataggio fs
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then SerialPort1.Open()    ' apertura della porta
@@ -471,23 +471,23 @@ Partial Public Class CalibrationForm
                             End If
                         End If
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 1
+                Case Variabili.TARA_ZERO
                     'gestione timer taratura canali fondo scala e zero
                     Timer1.Stop()
-                    ' ComboBoxCh.SelectedIndex is passed as is, while cases 3 and 4 pass
+                    ' ComboBoxCh.SelectedIndex is passed as is, while SAVE_ZERO and SAVE_SPAN pass
                     ' SelectChannel in 1..NumCanali.
                     ind_ch = ComboBoxCh.SelectedIndex
                     If SerialPort1.IsOpen = False Then SerialPort1.Open()    ' apertura della porta
                     If (Protocollo.TaraZero(SerialPort1, Timer2, ind_ch) = True) Then
-                        Variabili.flag_operazione = 0
+                        Variabili.flag_operazione = Variabili.LEGGI_PESO
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 2
+                Case Variabili.TARA_SPAN
                     'gestione timer taratura canali span
                     Timer1.Stop()
                     ind_ch = ComboBoxCh.SelectedIndex
@@ -495,12 +495,12 @@ Partial Public Class CalibrationForm
                     ' The full-scale value is passed as the raw text of TextBoxFS, without
                     ' parsing here.
                     If (Protocollo.TaraSpan(SerialPort1, Timer2, ind_ch, TextBoxFS.Text) = True) Then
-                        Variabili.flag_operazione = 0
+                        Variabili.flag_operazione = Variabili.LEGGI_PESO
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 7
+                Case Variabili.TARA_SHEET
 
                     Timer1.Stop()
 
@@ -514,10 +514,10 @@ Partial Public Class CalibrationForm
                         ind_ch = ind_ch + 1
                     Loop
 
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 31
+                Case Variabili.TARA_DEFAULT
                     'DEFAULT TARATURA
                     Timer1.Stop()
 
@@ -528,10 +528,10 @@ Partial Public Class CalibrationForm
                     ' reset in every case.
                     TaraDefault(SerialPort1, Timer2)
 
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 8
+                Case Variabili.DISCONNECT_OPERATION
                     'gestione timer reset
                     Peso1.Text = "        "
                     Peso2.Text = "        "
@@ -543,7 +543,7 @@ Partial Public Class CalibrationForm
                     Peso8.Text = "        "
                     PesoTotale.Text = "        "
 
-                Case 16
+                Case Variabili.SET_PROTOCOLLO
                     'IMP PROTOCOLLO
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
@@ -565,10 +565,10 @@ Partial Public Class CalibrationForm
                         End If
                     End If
                     Config.Color_Protocoll()
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 28
+                Case Variabili.SET_DIMENSIONI
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open() ' apertura della porta
@@ -584,11 +584,11 @@ Partial Public Class CalibrationForm
                     Do While Variabili.timeout_com <> 0
                         System.Windows.Forms.Application.DoEvents()
                     Loop
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
 
-                Case 29
+                Case Variabili.SET_COMPATIB
                     'IMP COMPATIBILITA
                     Timer1.Stop()
                     indice_compatib = ComboBoxCmp.SelectedIndex
@@ -610,15 +610,15 @@ Partial Public Class CalibrationForm
                     End If
                     Timer2.Start()
                     Variabili.timeout_com = 2
-                    ' Same wait as case 28, done after both outcomes of the compatibility
+                    ' Same wait as SET_DIMENSIONI, done after both outcomes of the compatibility
                     ' write.
                     Do While Variabili.timeout_com <> 0
                         System.Windows.Forms.Application.DoEvents()
                     Loop
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 18
+                Case Variabili.SET_BAUD
                     'IMP BAUDRATE
                     Timer1.Stop()
                     indice_rate = ComboBaud.SelectedIndex
@@ -632,10 +632,10 @@ Partial Public Class CalibrationForm
                         ' rate the device refused.
                         ComboBaud.SelectedIndex = Variabili.BaudCom2
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 30
+                Case Variabili.SET_FORMATO
                     Timer1.Stop()
                     indice_formato = ComboFormat.SelectedIndex
                     If SerialPort1.IsOpen = False Then
@@ -647,10 +647,10 @@ Partial Public Class CalibrationForm
                         ' On failure the combo goes back to FormatoCom2.
                         ComboFormat.SelectedIndex = Variabili.FormatoCom2
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 19
+                Case Variabili.SET_ADDRESS
                     'IMP ADDRESS
                     Timer1.Stop()
                     Variabili.Indirizzo = TextBoxAddr.Text
@@ -665,10 +665,10 @@ Partial Public Class CalibrationForm
                         ' only when the device accepts a new address.
                         TextBoxAddr.Text = Variabili.Indirizzo_Read
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 20
+                Case Variabili.LOAD_CONFIGURATION
                     Timer1.Stop()
 
                     Dim currentRow As String() 'Declarations
@@ -705,7 +705,7 @@ Partial Public Class CalibrationForm
                                             ' flag_operazione. The second pass never runs, so no
                                             ' channel count, calibration, rate or filter row
                                             ' from the file is sent; polling starts again.
-                                            Variabili.flag_operazione = 0
+                                            Variabili.flag_operazione = Variabili.LEGGI_PESO
                                             Timer1.Start()
                                             Exit Select
                                         End If
@@ -719,8 +719,8 @@ Partial Public Class CalibrationForm
 
                     Variabili.Numero_Righe = 0
 
-                    ' Second pass over the same file. Rows follow the layout written by case
-                    ' 21: row 1 channel count, rows 2-9 capacity;mV FS;zero for channels 1-8,
+                    ' Second pass over the same file. Rows follow the layout written by
+                    ' SAVE_TO_FILE: row 1 channel count, rows 2-9 capacity;mV FS;zero for channels 1-8,
                     ' row 10 division index, row 11 rate index, row 12 filter. Rows past 12
                     ' are read and ignored.
                     Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(Variabili.FileOpen)
@@ -749,7 +749,7 @@ Partial Public Class CalibrationForm
                                     Case 2
 
                                         ' Rows 2-9 must have at least three fields. The file
-                                        ' written by case 21 has four, because the trailing
+                                        ' written by SAVE_TO_FILE has four, because the trailing
                                         ' ";" leaves an empty last field. The text boxes are
                                         ' filled before Taratura_sheet is called, which
                                         ' receives only the channel number.
@@ -924,13 +924,13 @@ Partial Public Class CalibrationForm
                             End Try
                         Loop
                     End Using
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
-                Case 21
+                Case Variabili.SAVE_TO_FILE
                     Timer1.Stop()
 
                     ' A new StreamWriter replaces any existing file at FileSave. This is the
-                    ' same path the reading log in case 0 appends to.
+                    ' same path the reading log in LEGGI_PESO appends to.
                     Variabili.DataFile = New StreamWriter(Variabili.FileSave)
                     Dim app As String
                     app = TextChannel.Text
@@ -952,7 +952,7 @@ Partial Public Class CalibrationForm
                     app = TextCapac8.Text + ";" + TextmVFS8.Text + ";" + TextZero8.Text + ";"
                     Variabili.DataFile.WriteLine(app)
                     ' The division and rate are stored as combo indexes, which the load in
-                    ' case 20 sends back to the device unchanged.
+                    ' LOAD_CONFIGURATION sends back to the device unchanged.
                     app = ComboBoxVD.SelectedIndex
                     Variabili.DataFile.WriteLine(app)
                     app = ComboBoxRate.SelectedIndex
@@ -962,17 +962,17 @@ Partial Public Class CalibrationForm
                     Variabili.DataFile.Close()
                     MsgBox(Variabili.File_Saved, MsgBoxStyle.Information, Variabili.Save_toFile)
 
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 15
+                Case Variabili.ENTER_BOOT
                     'gestione passaggio a modo programmazione
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then SerialPort1.Open()   ' apertura della porta
                     If Protocollo.Go_Boot(SerialPort1, Timer2) = True Then
-                        ' Flag 99 makes any further tick a no-op while the port closes and the
+                        ' NO_OPERATION makes any further tick a no-op while the port closes and the
                         ' form hands over to the next window.
-                        Variabili.flag_operazione = 99
+                        Variabili.flag_operazione = Variabili.NO_OPERATION
                         System.Windows.Forms.Application.DoEvents()
                         If SerialPort1.IsOpen = True Then
                             SerialPort1.Close()
@@ -997,18 +997,18 @@ Partial Public Class CalibrationForm
                         End If
 
                     Else
-                        Variabili.flag_operazione = 0
+                        Variabili.flag_operazione = Variabili.LEGGI_PESO
                         Timer1.Start()
                     End If
-                Case 10
+                Case Variabili.EXIT_AND_SAVE
                     'gestione passaggio a modo bootloader
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then SerialPort1.Open()    ' apertura della porta
                     If Protocollo.Save_Dati(SerialPort1, Timer2) = True Then
-                        ' Same hand-over as case 15, but after Save_Dati, with a wait cursor
+                        ' Same hand-over as ENTER_BOOT, but after Save_Dati, with a wait cursor
                         ' and a pause until timeout_com counts down from 5, before SelectCom
                         ' is shown.
-                        Variabili.flag_operazione = 99
+                        Variabili.flag_operazione = Variabili.NO_OPERATION
                         System.Windows.Forms.Application.DoEvents()
                         SerialPort1.Close()
                         Timer1.Stop()
@@ -1023,11 +1023,11 @@ Partial Public Class CalibrationForm
                         SelectCom.Focus()
                         Me.Close()
                     Else
-                        Variabili.flag_operazione = 0
+                        Variabili.flag_operazione = Variabili.LEGGI_PESO
                         Timer1.Start()
                     End If
 
-                Case 14
+                Case Variabili.SAVE_AND_END
                     'gestione save config
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
@@ -1054,10 +1054,10 @@ Partial Public Class CalibrationForm
                         EnableButton.Text = Variabili.TestoEnablePanel
                         Init_Valori()
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 22
+                Case Variabili.SAVE_ZERO_SPAN
                     'SALVATAGGIO BAUDRATE
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
@@ -1069,10 +1069,10 @@ Partial Public Class CalibrationForm
                         ' Set_Baud_Layer runs only when the device confirms the save.
                         Set_Baud_Layer()
                     End If
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = Variabili.LEGGI_PESO
                     Timer1.Start()
 
-                Case 9
+                Case Variabili.EXIT_WITHOUT_SAVE
                     'gestione pulsante di disconnessione
                     System.Windows.Forms.Application.DoEvents()
                     If SerialPort1.IsOpen = True Then
@@ -1083,18 +1083,18 @@ Partial Public Class CalibrationForm
                     SelectCom.Show()
                     SelectCom.Focus()
                     Me.Close()
-                ' Ticks with these values do nothing. While flag_operazione is 99, after a
+                ' Ticks with these values do nothing. While flag_operazione is NO_OPERATION, after a
                 ' hand-over to programming or boot mode, the form stays idle.
-                Case 6
+                Case Variabili.SET_PARAMETRI
                 Case 17
                 Case 26
-                Case 99
+                Case Variabili.NO_OPERATION
             End Select
         Catch ex As Exception
             ' Any exception that escapes a case is shown, its operation is dropped and Timer1
             ' restarts, so polling goes on.
             MsgBox(ex.Message, MsgBoxStyle.Critical)
-            Variabili.flag_operazione = 0
+            Variabili.flag_operazione = Variabili.LEGGI_PESO
             Timer1.Start()
         End Try
 

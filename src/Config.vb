@@ -90,7 +90,7 @@ Public Class Config
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        flag_operazione = 22
+        flag_operazione = SAVE_ZERO_SPAN
         Me.Close()
     End Sub
 
@@ -98,7 +98,7 @@ Public Class Config
         ' Only Yes raises the request. No leaves flag_operazione as it was.
         If MsgBox(AzzeraCont, MsgBoxStyle.YesNo + vbCritical, "") = MsgBoxResult.Yes Then
 
-            flag_operazione = 25
+            flag_operazione = AZZERA_CONTATORE
 
         End If
     End Sub
@@ -110,31 +110,31 @@ Public Class Config
         Select Case DirectCast(sender, Button).Text
             Case "Profibus"
                 Protoc = 0
-                flag_operazione = 16
+                flag_operazione = SET_PROTOCOLLO
 
             Case "Devicenet"
                 Protoc = 1
-                flag_operazione = 16
+                flag_operazione = SET_PROTOCOLLO
 
             Case "Modbus"
                 Protoc = 2
-                flag_operazione = 16
+                flag_operazione = SET_PROTOCOLLO
 
             Case "Canopen"
                 Protoc = 3
-                flag_operazione = 16
+                flag_operazione = SET_PROTOCOLLO
 
             Case "Profinet"
                 Protoc = 4
-                flag_operazione = 16
+                flag_operazione = SET_PROTOCOLLO
 
             Case "Ethernet IP"
                 Protoc = 5
-                flag_operazione = 16
+                flag_operazione = SET_PROTOCOLLO
 
             Case "EtherCAT"
                 Protoc = 6
-                flag_operazione = 16
+                flag_operazione = SET_PROTOCOLLO
 
         End Select
 
@@ -155,7 +155,7 @@ Public Class Config
         ' This holds only while names end in a single digit from 1 to 8; a non-digit ending gives
         ' 0.
         SelectChannel = Val(buttonName.Substring(buttonName.Length - 1))
-        flag_operazione = 3
+        flag_operazione = SAVE_ZERO
 
     End Sub
 
@@ -163,7 +163,7 @@ Public Class Config
         Dim buttonName As String = DirectCast(sender, Button).Name
         DirectCast(sender, Button).BackColor = Color.Gainsboro
         SelectChannel = Val(buttonName.Substring(buttonName.Length - 1))
-        flag_operazione = 4
+        flag_operazione = SAVE_SPAN
     End Sub
 
     Public Sub Color_Protocoll()

@@ -33,7 +33,7 @@ Public Class SelectCom
         Variabili.Stringa_P35001 = "P35001"
         Variabili.Stringa_P35004 = "P35004"
         ' A pending operation of an earlier connection must not run on the new one.
-        Variabili.flag_operazione = 0
+        Variabili.flag_operazione = Variabili.LEGGI_PESO
         CalibrationForm.Show()
     End Sub
 

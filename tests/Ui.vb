@@ -134,7 +134,7 @@ Public Module Ui
     Public Sub Operate(button As Button)
         Assert.True(button.CanSelect, button.Name & " cannot be clicked")
         button.PerformClick()
-        Assert.True(Pump(Function() Variabili.flag_operazione = 0), "operation not carried out")
+        Assert.True(Pump(Function() Variabili.flag_operazione = Variabili.LEGGI_PESO), "operation not carried out")
     End Sub
 
     ''' <summary>
