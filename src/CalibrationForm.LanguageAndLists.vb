@@ -276,8 +276,8 @@ Partial Public Class CalibrationForm
     Public Sub Set_Baud_Layer()
 
         ' This branch shows the baud controls and hides the format controls, which an earlier
-        ' call under program 35001 with Protoc 2 may have shown.
-        If (Protoc = 1) Or (Protoc = 3) Or (Num_Programma = 11) Then
+        ' call under program 35001 with MODBUS may have shown.
+        If (Protoc = DEVICENET) Or (Protoc = CANOPEN) Or (Num_Programma = 11) Then
             Me.ComboBaud.Visible = True
             Me.SetBaud.Visible = True
             Me.Label17.Visible = True
@@ -285,8 +285,8 @@ Partial Public Class CalibrationForm
             Me.SetFormat.Visible = False
             Me.ComboFormat.Visible = False
 
-        ElseIf Num_Programma = 35001 And Protoc = 2 Then
-            ' Only program 35001 with Protoc 2 shows the format controls as well as the baud
+        ElseIf Num_Programma = 35001 And Protoc = MODBUS Then
+            ' Only program 35001 with MODBUS shows the format controls as well as the baud
             ' controls.
             Me.ComboBaud.Visible = True
             Me.SetBaud.Visible = True
@@ -363,10 +363,10 @@ Partial Public Class CalibrationForm
         Try
             Me.ComboBaud.Items.Clear()
 
-            ' This group is used only when Protoc is 3 and Connessione_Baud is not 9600. Protoc 3
-            ' at 9600 falls through to the shorter lists below. Branch order matters: program
-            ' 35001 with Protoc 3 at another rate gets this group, not the 1200 to 115200 list.
-            If (Connessione_Baud <> 9600) And (Protoc = 3) Then
+            ' This group is used only when Protoc is CANOPEN and Connessione_Baud is not 9600.
+            ' CANOPEN at 9600 falls through to the shorter lists below. Branch order matters: program
+            ' 35001 with CANOPEN at another rate gets this group, not the 1200 to 115200 list.
+            If (Connessione_Baud <> 9600) And (Protoc = CANOPEN) Then
                 If (Num_Programma = 15 Or Num_Programma = 35001) Then
                     Me.ComboBaud.Items.Add("    LSS")
                     Me.ComboBaud.Items.Add("   20 K")
@@ -400,7 +400,7 @@ Partial Public Class CalibrationForm
                 Me.ComboBaud.Items.Add("  38400")
                 Me.ComboBaud.Items.Add(" 115200")
 
-            ElseIf Num_Programma = 35001 And Protoc = 2 Then
+            ElseIf Num_Programma = 35001 And Protoc = MODBUS Then
                 Me.ComboBaud.Items.Add("   1200")
                 Me.ComboBaud.Items.Add("   2400")
                 Me.ComboBaud.Items.Add("   4800")
@@ -415,15 +415,15 @@ Partial Public Class CalibrationForm
                 Me.ComboBaud.Items.Add("    250")
                 Me.ComboBaud.Items.Add("    500")
             End If
-            ' Protoc 1 never reaches the first branch or the 35001 branch, so it always gets a
+            ' DEVICENET never reaches the first branch or the 35001 branch, so it always gets a
             ' three-entry list, and indexes above 2 fall back to the first entry. These resets
             ' overwrite BaudCom2 itself, so the new value remains after this method returns.
-            If Protoc = 1 And BaudCom2 > 2 Then
+            If Protoc = DEVICENET And BaudCom2 > 2 Then
                 BaudCom2 = 0
             End If
             ' The limit is the last index of the list just filled: 8 for the nine-entry list of
             ' programs 15 and 35001, less for program 18, other programs and 9600 baud.
-            If Protoc = 3 And BaudCom2 > Me.ComboBaud.Items.Count - 1 Then
+            If Protoc = CANOPEN And BaudCom2 > Me.ComboBaud.Items.Count - 1 Then
                 BaudCom2 = 0
             End If
             ' SelectedIndex accepts only -1 up to the item count minus one. A value past the end

@@ -25,21 +25,21 @@ Partial Public Class CalibrationForm
                 Case Variabili.LEGGI_PESO
                     'gestione timer aperto in configurazione
 
-                    If Variabili.Protoc = 4 Or Variabili.Protoc = 5 Or Variabili.Protoc = 6 Then
+                    If Variabili.Protoc = Variabili.PROFINET Or Variabili.Protoc = Variabili.ETHERNET_IP Or Variabili.Protoc = Variabili.ETHERCAT Then
                         PanelEthernet.Visible = True
-                        ' Programs 19 and 35001 also show PanelDim when one of protocols 4-6
-                        ' is selected.
+                        ' Programs 19 and 35001 also show PanelDim when PROFINET, ETHERNET_IP or
+                        ' ETHERCAT is selected.
                         If Variabili.Num_Programma = 19 Or Variabili.Num_Programma = 35001 Then PanelDim.Visible = True Else PanelDim.Visible = False
-                    ElseIf Variabili.Protoc = 0 Then
+                    ElseIf Variabili.Protoc = Variabili.PROFIBUS Then
                         PanelDim.Visible = True
                     Else
                         If Variabili.Num_Programma = 35002 Then PanelEthernet.Visible = True Else PanelEthernet.Visible = False
                         PanelDim.Visible = False
                     End If
                     If Variabili.Num_Programma = 19 Or Variabili.Num_Programma = 35001 Then
-                        ' For programs 19 and 35001, protocols 4 and 6 hide the IP and subnet
+                        ' For programs 19 and 35001, PROFINET and ETHERCAT hide the IP and subnet
                         ' fields and their buttons; any other protocol shows them.
-                        If Variabili.Protoc = 4 Or Variabili.Protoc = 6 Then
+                        If Variabili.Protoc = Variabili.PROFINET Or Variabili.Protoc = Variabili.ETHERCAT Then
                             Address_IP.Visible = False
                             BoxIP1.Visible = False
                             BoxIP2.Visible = False
@@ -552,9 +552,9 @@ Partial Public Class CalibrationForm
 
                     If Protocollo.Imp_Protoc(SerialPort1, Timer2, Variabili.Protoc) = True Then
                         MsgBox(Variabili.SetProtoc_OK, MsgBoxStyle.Information, Variabili.SetProtoc)
-                        ' Protocols 1 and 3 force BaudCom2 to 1 before Init_combo_BaudRate
+                        ' DEVICENET and CANOPEN force BaudCom2 to 1 before Init_combo_BaudRate
                         ' rebuilds the baud list.
-                        If Variabili.Protoc = 1 Or Variabili.Protoc = 3 Then Variabili.BaudCom2 = 1
+                        If Variabili.Protoc = Variabili.DEVICENET Or Variabili.Protoc = Variabili.CANOPEN Then Variabili.BaudCom2 = 1
                         Init_combo_BaudRate()
                     Else
                         ' When the protocol write fails, the device settings are read back and

@@ -109,31 +109,31 @@ Public Class Config
         ' flag_operazione unchanged.
         Select Case DirectCast(sender, Button).Text
             Case "Profibus"
-                Protoc = 0
+                Protoc = PROFIBUS
                 flag_operazione = SET_PROTOCOLLO
 
             Case "Devicenet"
-                Protoc = 1
+                Protoc = DEVICENET
                 flag_operazione = SET_PROTOCOLLO
 
             Case "Modbus"
-                Protoc = 2
+                Protoc = MODBUS
                 flag_operazione = SET_PROTOCOLLO
 
             Case "Canopen"
-                Protoc = 3
+                Protoc = CANOPEN
                 flag_operazione = SET_PROTOCOLLO
 
             Case "Profinet"
-                Protoc = 4
+                Protoc = PROFINET
                 flag_operazione = SET_PROTOCOLLO
 
             Case "Ethernet IP"
-                Protoc = 5
+                Protoc = ETHERNET_IP
                 flag_operazione = SET_PROTOCOLLO
 
             Case "EtherCAT"
-                Protoc = 6
+                Protoc = ETHERCAT
                 flag_operazione = SET_PROTOCOLLO
 
         End Select
@@ -180,15 +180,15 @@ Public Class Config
             Butt_Ethercat.ForeColor = Color.White
 
 
-            ' A Protoc outside 0 to 6 leaves every button white.
-            If Protoc = 0 Then ProfibusButt.ForeColor = Color.Red
-            If Protoc = 1 Then DeviceButt.ForeColor = Color.Red
-            If Protoc = 2 Then Modbusbutt.ForeColor = Color.Red
-            If Protoc = 3 Then CanopenButt.ForeColor = Color.Red
+            ' A Protoc outside PROFIBUS to ETHERCAT leaves every button white.
+            If Protoc = PROFIBUS Then ProfibusButt.ForeColor = Color.Red
+            If Protoc = DEVICENET Then DeviceButt.ForeColor = Color.Red
+            If Protoc = MODBUS Then Modbusbutt.ForeColor = Color.Red
+            If Protoc = CANOPEN Then CanopenButt.ForeColor = Color.Red
 
-            If Protoc = 4 Then Butt_Profinet.ForeColor = Color.Red
-            If Protoc = 5 Then Butt_Ethernet.ForeColor = Color.Red
-            If Protoc = 6 Then Butt_Ethercat.ForeColor = Color.Red
+            If Protoc = PROFINET Then Butt_Profinet.ForeColor = Color.Red
+            If Protoc = ETHERNET_IP Then Butt_Ethernet.ForeColor = Color.Red
+            If Protoc = ETHERCAT Then Butt_Ethercat.ForeColor = Color.Red
 
         Catch ex As Exception
         End Try
