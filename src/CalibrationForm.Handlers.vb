@@ -208,7 +208,7 @@ Partial Public Class CalibrationForm
                 ' file is created.
                 If Variabili.FileSave = Nothing Then Exit Sub
                 Variabili.DataFile = New System.IO.StreamWriter(Variabili.FileSave)
-                If Variabili.Lingua = 0 Then
+                If Variabili.Lingua = Variabili.INGLESE Then
                     Intestazione = "Index;Channel 1;Channel 2;Channel 3;Channel 4;Channel 5;Channel 6;Channel 7;Channel 8;Total;Date & Time"
                 Else
                     Intestazione = "Indeks;Kanał 1;Kanał 2;Kanał 3;Kanał 4;Kanał 5;Kanał 6;Kanał 7;Kanał 8;Suma;Data & czas"
@@ -256,7 +256,7 @@ Partial Public Class CalibrationForm
             Me.ValDivButton.Visible = True
             ' Index 8 is the "All" entry of the channel list.
             Me.ComboBoxCh.SelectedIndex = 8
-            If Variabili.Lingua = 0 Then
+            If Variabili.Lingua = Variabili.INGLESE Then
                 Me.NumOfChan.Text = "Number of Channel: " + Str(Variabili.NumCanali)
                 Me.LabelChan.Text = "Channel: All"
             Else
@@ -571,7 +571,7 @@ Partial Public Class CalibrationForm
             ' 0 shows weight, 1 shows points and 2 shows mV/V. In mV/V mode the total is hidden.
             Variabili.flag_leggi_dati = ComboBoxVisual.SelectedIndex
             If Variabili.flag_leggi_dati = 2 Then
-                If Variabili.Lingua = 1 Then
+                If Variabili.Lingua = Variabili.POLACCO Then
                     Me.Weight1.Text = "Miliwolt/V 1"
                     Me.Weight2.Text = "Miliwolt/V 2"
                     Me.Weight3.Text = "Miliwolt/V 3"
@@ -593,7 +593,7 @@ Partial Public Class CalibrationForm
                 Me.WeightTot.Visible = False
                 Me.PesoTotale.Visible = False
             ElseIf Variabili.flag_leggi_dati = 0 Then
-                If Variabili.Lingua = 1 Then
+                If Variabili.Lingua = Variabili.POLACCO Then
                     Me.Weight1.Text = "Waga 1"
                     Me.Weight2.Text = "Waga 2"
                     Me.Weight3.Text = "Waga 3"
@@ -619,7 +619,7 @@ Partial Public Class CalibrationForm
 
 
             ElseIf Variabili.flag_leggi_dati = 1 Then
-                If Variabili.Lingua = 1 Then
+                If Variabili.Lingua = Variabili.POLACCO Then
                     Me.Weight1.Text = "Punkty 1"
                     Me.Weight2.Text = "Punkty 2"
                     Me.Weight3.Text = "Punkty 3"
@@ -650,7 +650,7 @@ Partial Public Class CalibrationForm
 
     Private Sub SalvaButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvaButton.Click
         Try
-            If Variabili.Lingua = 0 Then
+            If Variabili.Lingua = Variabili.INGLESE Then
                 SaveFile.Filter = "Text File|*.txt"
                 SaveFile.Title = "Save file"
             Else
@@ -683,7 +683,7 @@ Partial Public Class CalibrationForm
             ' file or no PDF viewer, shows the message instead.
             Process.Start(Application.StartupPath + "\Man_PWIN02.pdf")
         Catch ex As Exception
-            If Variabili.Lingua = 0 Then
+            If Variabili.Lingua = Variabili.INGLESE Then
                 MsgBox("Manual not available", MsgBoxStyle.Critical)
             Else
                 MsgBox("Podręcznik nie jest dostępna", MsgBoxStyle.Critical)
@@ -700,7 +700,7 @@ Partial Public Class CalibrationForm
         Dim InfoFile As String
         ' The language is switched for this session before it is saved. If writing the file fails,
         ' the change still holds until the program closes.
-        Variabili.Lingua = 0
+        Variabili.Lingua = Variabili.INGLESE
         Gestione_Lingua_JBOX()
         'salva modalità su file
         InfoFile = "INGLESE"
@@ -718,7 +718,7 @@ Partial Public Class CalibrationForm
     Private Sub PolskiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PolskiToolStripMenuItem.Click
         Dim NomeFile As String
         Dim InfoFile As String
-        Variabili.Lingua = 1
+        Variabili.Lingua = Variabili.POLACCO
         Gestione_Lingua_JBOX()
         'salva modalità su file
         InfoFile = "POLACCO"

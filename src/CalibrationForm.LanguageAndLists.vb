@@ -5,13 +5,13 @@ Partial Public Class CalibrationForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Lingua 1 selects Polish; any other value, including 0, selects English. It sets control
+    ''' POLACCO selects Polish; any other Lingua, INGLESE included, selects English. It sets control
     ''' captions and the shared message strings, and running it again overwrites all of them, so it
     ''' can be called again after a language change.
     ''' </summary>
     Public Sub Gestione_Lingua_JBOX()
 
-        If Lingua = 1 Then
+        If Lingua = POLACCO Then
             Me.Label18.Text = "Wyświetlam:"
             TestoVersion = "Wersja oprogram.:"
             TestoMsgErr = "BŁĄD "
@@ -254,7 +254,7 @@ Partial Public Class CalibrationForm
         ' Clearing first stops repeated calls from adding duplicate entries. The previous
         ' selection is lost and is not restored here.
         ComboBoxVisual.Items.Clear()
-        If Lingua = 1 Then
+        If Lingua = POLACCO Then
             ' Entries are picked by position, so both languages must keep weight, points and mV/V
             ' at indexes 0, 1 and 2. The leading spaces only align the text.
             ComboBoxVisual.Items.Add("     WAGA")

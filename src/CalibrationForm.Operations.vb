@@ -763,7 +763,7 @@ Partial Public Class CalibrationForm
                                         ' to be at least their number.
                                         If (Val(TextCapac1.Text) > 0 And Val(TextmVFS1.Text) > 0) Then
                                             If Taratura_sheet(1) = False Then
-                                                If Variabili.Lingua = 1 Then
+                                                If Variabili.Lingua = Variabili.POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  1", MsgBoxStyle.Critical, Variabili.Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 1 can not be saved", MsgBoxStyle.Critical, Variabili.Testo_Load)
@@ -777,7 +777,7 @@ Partial Public Class CalibrationForm
                                         TextZero2.Text = currentRow(2)
                                         If (Variabili.NumCanali > 1 And Val(TextCapac2.Text) > 0 And Val(TextmVFS2.Text) > 0) Then
                                             If Taratura_sheet(2) = False Then
-                                                If Variabili.Lingua = 1 Then
+                                                If Variabili.Lingua = Variabili.POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  2", MsgBoxStyle.Critical, Variabili.Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 2 can not be saved", MsgBoxStyle.Critical, Variabili.Testo_Load)
@@ -791,7 +791,7 @@ Partial Public Class CalibrationForm
                                         TextZero3.Text = currentRow(2)
                                         If (Variabili.NumCanali > 2 And Val(TextCapac3.Text) > 0 And Val(TextmVFS3.Text) > 0) Then
                                             If Taratura_sheet(3) = False Then
-                                                If Variabili.Lingua = 1 Then
+                                                If Variabili.Lingua = Variabili.POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  3", MsgBoxStyle.Critical, Variabili.Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 3 can not be saved", MsgBoxStyle.Critical, Variabili.Testo_Load)
@@ -805,7 +805,7 @@ Partial Public Class CalibrationForm
                                         TextZero4.Text = currentRow(2)
                                         If (Variabili.NumCanali > 3 And Val(TextCapac4.Text) > 0 And Val(TextmVFS4.Text) > 0) Then
                                             If Taratura_sheet(4) = False Then
-                                                If Variabili.Lingua = 1 Then
+                                                If Variabili.Lingua = Variabili.POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  4", MsgBoxStyle.Critical, Variabili.Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 4 can not be saved", MsgBoxStyle.Critical, Variabili.Testo_Load)
@@ -819,7 +819,7 @@ Partial Public Class CalibrationForm
                                         TextZero5.Text = currentRow(2)
                                         If (Variabili.NumCanali > 4 And Val(TextCapac5.Text) > 0 And Val(TextmVFS5.Text) > 0) Then
                                             If Taratura_sheet(5) = False Then
-                                                If Variabili.Lingua = 1 Then
+                                                If Variabili.Lingua = Variabili.POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  5", MsgBoxStyle.Critical, Variabili.Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 5 can not be saved", MsgBoxStyle.Critical, Variabili.Testo_Load)
@@ -833,7 +833,7 @@ Partial Public Class CalibrationForm
                                         TextZero6.Text = currentRow(2)
                                         If (Variabili.NumCanali > 5 And Val(TextCapac6.Text) > 0 And Val(TextmVFS6.Text) > 0) Then
                                             If Taratura_sheet(6) = False Then
-                                                If Variabili.Lingua = 1 Then
+                                                If Variabili.Lingua = Variabili.POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  6", MsgBoxStyle.Critical, Variabili.Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 6 can not be saved", MsgBoxStyle.Critical, Variabili.Testo_Load)
@@ -847,7 +847,7 @@ Partial Public Class CalibrationForm
                                         TextZero7.Text = currentRow(2)
                                         If (Variabili.NumCanali > 6 And Val(TextCapac7.Text) > 0 And Val(TextmVFS7.Text) > 0) Then
                                             If Taratura_sheet(7) = False Then
-                                                If Variabili.Lingua = 1 Then
+                                                If Variabili.Lingua = Variabili.POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  7", MsgBoxStyle.Critical, Variabili.Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 7 can not be saved", MsgBoxStyle.Critical, Variabili.Testo_Load)
@@ -861,7 +861,7 @@ Partial Public Class CalibrationForm
                                         TextZero8.Text = currentRow(2)
                                         If (Variabili.NumCanali > 7 And Val(TextCapac8.Text) > 0 And Val(TextmVFS8.Text) > 0) Then
                                             If Taratura_sheet(8) = False Then
-                                                If Variabili.Lingua = 1 Then
+                                                If Variabili.Lingua = Variabili.POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  8", MsgBoxStyle.Critical, Variabili.Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 8 can not be saved", MsgBoxStyle.Critical, Variabili.Testo_Load)

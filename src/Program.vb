@@ -8,10 +8,10 @@ Public Class Program
     Const ACK As Integer = 6
 
     ''' <summary>
-    ''' Lingua 1 selects Polish, any other value English, as in Gestione_Lingua_JBOX.
+    ''' Lingua POLACCO selects Polish, any other value English, as in Gestione_Lingua_JBOX.
     ''' </summary>
     Private Sub Program_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If Variabili.Lingua = 1 Then
+        If Variabili.Lingua = Variabili.POLACCO Then
             Me.FileButton.Text = "Plik..."
             Me.ProgramButton.Text = "Programuj"
             Variabili.Testo_NO_File = "Nie wybrano pliku!"
