@@ -335,7 +335,7 @@ Partial Public Class CalibrationForm
             Me.ComboBoxCmp.SelectedIndex = Variabili.Compatib
             ' At 9600 baud the baud and format controls stay hidden. Any other connection speed
             ' shows them through Set_Baud_Layer.
-            If Variabili.Connessione_Baud <> 9600 Then
+            If Variabili.Connessione_Baud <> Variabili.BAUD_9600 Then
                 Set_Baud_Layer()
             Else
                 Me.ComboBaud.Visible = False
@@ -570,7 +570,7 @@ Partial Public Class CalibrationForm
         Try
             ' 0 shows weight, 1 shows points and 2 shows mV/V. In mV/V mode the total is hidden.
             Variabili.flag_leggi_dati = ComboBoxVisual.SelectedIndex
-            If Variabili.flag_leggi_dati = 2 Then
+            If Variabili.flag_leggi_dati = Variabili.MILLIVOLT Then
                 If Variabili.Lingua = Variabili.POLACCO Then
                     Me.Weight1.Text = "Miliwolt/V 1"
                     Me.Weight2.Text = "Miliwolt/V 2"
@@ -592,7 +592,7 @@ Partial Public Class CalibrationForm
                 End If
                 Me.WeightTot.Visible = False
                 Me.PesoTotale.Visible = False
-            ElseIf Variabili.flag_leggi_dati = 0 Then
+            ElseIf Variabili.flag_leggi_dati = Variabili.PESO_LORDO Then
                 If Variabili.Lingua = Variabili.POLACCO Then
                     Me.Weight1.Text = "Waga 1"
                     Me.Weight2.Text = "Waga 2"
@@ -618,7 +618,7 @@ Partial Public Class CalibrationForm
                 Me.PesoTotale.Visible = True
 
 
-            ElseIf Variabili.flag_leggi_dati = 1 Then
+            ElseIf Variabili.flag_leggi_dati = Variabili.PUNTI Then
                 If Variabili.Lingua = Variabili.POLACCO Then
                     Me.Weight1.Text = "Punkty 1"
                     Me.Weight2.Text = "Punkty 2"

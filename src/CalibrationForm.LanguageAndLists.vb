@@ -366,7 +366,7 @@ Partial Public Class CalibrationForm
             ' This group is used only when Protoc is CANOPEN and Connessione_Baud is not 9600.
             ' CANOPEN at 9600 falls through to the shorter lists below. Branch order matters: program
             ' 35001 with CANOPEN at another rate gets this group, not the 1200 to 115200 list.
-            If (Connessione_Baud <> 9600) And (Protoc = CANOPEN) Then
+            If (Connessione_Baud <> BAUD_9600) And (Protoc = CANOPEN) Then
                 If (Num_Programma = 15 Or Num_Programma = 35001) Then
                     Me.ComboBaud.Items.Add("    LSS")
                     Me.ComboBaud.Items.Add("   20 K")

@@ -262,7 +262,7 @@ Partial Public Class CalibrationForm
             ComboBoxRate.Items.Add("   100 Hz")
             ' The 200, 400 and 800 Hz rates are offered only when the link is not at 9600
             ' baud.
-            If (Variabili.Baud_Rate <> 9600) Then
+            If (Variabili.Baud_Rate <> Variabili.BAUD_9600) Then
                 ComboBoxRate.Items.Add("   200 Hz")
                 ComboBoxRate.Items.Add("   400 Hz")
                 ComboBoxRate.Items.Add("   800 Hz")
@@ -333,7 +333,7 @@ Partial Public Class CalibrationForm
             ' This comes after the lists and stored values are loaded, so the first view shown
             ' is item 0.
             ComboBoxVisual.SelectedIndex = 0
-            Variabili.flag_leggi_dati = 0
+            Variabili.flag_leggi_dati = Variabili.PESO_LORDO
             Variabili.flag_operazione = Variabili.LEGGI_PESO
             Timer1.Start()
 

@@ -141,7 +141,7 @@ Partial Public Class CalibrationForm
                             ' Peso_Rx.
                             If Peso3.Text <> "   O-L  " And Peso2.Text <> "   O-L  " And Peso1.Text <> "   O-L  " And Peso4.Text <> "   O-L  " And Peso5.Text <> "   O-L  " And Peso6.Text <> "   O-L  " And Peso7.Text <> "   O-L  " And Peso8.Text <> "   O-L  " Then
 
-                                If Variabili.flag_leggi_dati = 0 Then
+                                If Variabili.flag_leggi_dati = Variabili.PESO_LORDO Then
                                     ' Unused channels are "" and Val("") is 0, so they add
                                     ' nothing. For example, with three channels reading 100,
                                     ' 250 and 75, the sum is 425.

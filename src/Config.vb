@@ -27,7 +27,7 @@ Public Class Config
         Else
             ' This branch does not touch the Profinet, Ethernet IP and EtherCAT buttons, so they
             ' keep the visibility set in the designer.
-            If Connessione_Baud = 9600 Then
+            If Connessione_Baud = BAUD_9600 Then
                 Me.ProfibusButt.Visible = 0
                 Me.DeviceButt.Visible = 0
                 Me.Modbusbutt.Visible = 0

@@ -104,8 +104,8 @@ Module Protocollo
     End Function
 
     ''' <summary>
-    ''' Reads the eight channels in the mode flag_leggi_dati names: 0 weight (in display divisions),
-    ''' 1 points, 2 mV/V in millionths.
+    ''' Reads the eight channels in the mode flag_leggi_dati names: PESO_LORDO weight (in display
+    ''' divisions), PUNTI points, MILLIVOLT mV/V in millionths.
     ''' </summary>
     Public Function Leggi_valori(ByRef PortSerial As System.IO.Ports.SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
         Dim Dati As String = Scambia(PortSerial, Tempo, "W" & Variabili.flag_leggi_dati, True)
@@ -115,9 +115,9 @@ Module Protocollo
             Valore = Valore_32(Mid(Dati, Canale * 8 + 1, 8))
             If Valore = -&H80000000L Then
                 Variabili.Peso_Rx(Canale) = "   O-L  "
-            ElseIf Variabili.flag_leggi_dati = 0 Then
+            ElseIf Variabili.flag_leggi_dati = Variabili.PESO_LORDO Then
                 Variabili.Peso_Rx(Canale) = Formatta_Peso(Valore * Variabili.DisplayDiv_Read)
-            ElseIf Variabili.flag_leggi_dati = 1 Then
+            ElseIf Variabili.flag_leggi_dati = Variabili.PUNTI Then
                 Variabili.Peso_Rx(Canale) = CStr(Valore)
             Else
                 Variabili.Peso_Rx(Canale) = (Valore / 1000000).ToString("0.0000", Globalization.CultureInfo.InvariantCulture)
