@@ -18,39 +18,39 @@ Partial Public Class CalibrationForm
                 Case 1
                     ' Val reads only the leading number and always uses '.' as the decimal point.
                     ' Empty or non-numeric text gives 0.
-                    Capac = CDbl(Val(Me.TextCapac1.Text))
-                    SpanPoint = CDbl(Val(Me.TextmVFS1.Text))
-                    Zero = CDbl(Val(Me.TextZero1.Text))
+                    Capac = Val(Me.TextCapac1.Text)
+                    SpanPoint = Val(Me.TextmVFS1.Text)
+                    Zero = Val(Me.TextZero1.Text)
 
                 Case 2
-                    Capac = CDbl(Val(Me.TextCapac2.Text))
-                    SpanPoint = CDbl(Val(Me.TextmVFS2.Text))
-                    Zero = CDbl(Val(Me.TextZero2.Text))
+                    Capac = Val(Me.TextCapac2.Text)
+                    SpanPoint = Val(Me.TextmVFS2.Text)
+                    Zero = Val(Me.TextZero2.Text)
 
                 Case 3
-                    Capac = CDbl(Val(Me.TextCapac3.Text))
-                    SpanPoint = CDbl(Val(Me.TextmVFS3.Text))
-                    Zero = CDbl(Val(Me.TextZero3.Text))
+                    Capac = Val(Me.TextCapac3.Text)
+                    SpanPoint = Val(Me.TextmVFS3.Text)
+                    Zero = Val(Me.TextZero3.Text)
                 Case 4
-                    Capac = CDbl(Val(Me.TextCapac4.Text))
-                    SpanPoint = CDbl(Val(Me.TextmVFS4.Text))
-                    Zero = CDbl(Val(Me.TextZero4.Text))
+                    Capac = Val(Me.TextCapac4.Text)
+                    SpanPoint = Val(Me.TextmVFS4.Text)
+                    Zero = Val(Me.TextZero4.Text)
                 Case 5
-                    Capac = CDbl(Val(Me.TextCapac5.Text))
-                    SpanPoint = CDbl(Val(Me.TextmVFS5.Text))
-                    Zero = CDbl(Val(Me.TextZero5.Text))
+                    Capac = Val(Me.TextCapac5.Text)
+                    SpanPoint = Val(Me.TextmVFS5.Text)
+                    Zero = Val(Me.TextZero5.Text)
                 Case 6
-                    Capac = CDbl(Val(Me.TextCapac6.Text))
-                    SpanPoint = CDbl(Val(Me.TextmVFS6.Text))
-                    Zero = CDbl(Val(Me.TextZero6.Text))
+                    Capac = Val(Me.TextCapac6.Text)
+                    SpanPoint = Val(Me.TextmVFS6.Text)
+                    Zero = Val(Me.TextZero6.Text)
                 Case 7
-                    Capac = CDbl(Val(Me.TextCapac7.Text))
-                    SpanPoint = CDbl(Val(Me.TextmVFS7.Text))
-                    Zero = CDbl(Val(Me.TextZero7.Text))
+                    Capac = Val(Me.TextCapac7.Text)
+                    SpanPoint = Val(Me.TextmVFS7.Text)
+                    Zero = Val(Me.TextZero7.Text)
                 Case 8
-                    Capac = CDbl(Val(Me.TextCapac8.Text))
-                    SpanPoint = CDbl(Val(Me.TextmVFS8.Text))
-                    Zero = CDbl(Val(Me.TextZero8.Text))
+                    Capac = Val(Me.TextCapac8.Text)
+                    SpanPoint = Val(Me.TextmVFS8.Text)
+                    Zero = Val(Me.TextZero8.Text)
             End Select
             ' Both capacity and mV/V must be non-zero. Zero may be 0. If either check fails,
             ' nothing is sent to the device.
@@ -62,7 +62,6 @@ Partial Public Class CalibrationForm
                     Taratura_sheet = False
                     Exit Function
                 Else 'zero eseguito con successo
-                    SpanPoint = CDbl(Val(SpanPoint))
                     Dim Moved As Integer = 1
                     ' While the value is above 10 it is divided by 10, at most eight times.
                     ' Setting Moved to 8 ends the loop at the first value of 10 or less. For

@@ -8,14 +8,6 @@ Partial Public Class CalibrationForm
     Inherits System.Windows.Forms.Form
 
 
-#Region "USB Event"
-
-#Disable Warning IDE1006 ' Naming Styles
-
-#Enable Warning IDE1006 ' Naming Styles
-
-#End Region
-
 #Region "UsbEvent"
 
     ''' <summary>
@@ -153,19 +145,7 @@ Partial Public Class CalibrationForm
         End If
 
 
-        Dim test_version1 As String
-        Dim test_version2 As String
-        Dim test_version3 As String
-        Dim test_version4 As String
-        Dim test_version5 As String
-        Dim test_version6 As String
         Dim Data_Version_text As String
-        test_version1 = "PDT415"
-        test_version2 = "PDT409"
-        test_version3 = "PDT411"
-        test_version4 = "PDT417"
-        test_version5 = "PDT418"
-        test_version6 = "PDT419"
         Try
 
             ' Timer1 is held stopped during the start-up wait and exchange on the port, so no
@@ -209,22 +189,22 @@ Partial Public Class CalibrationForm
             ' These checks are independent and none returns early. A string matches at most
             ' one name, and no match leaves Num_Programma at 0. PDT409, PDT417 and PDT418 all
             ' map to 18.
-            If (String.Compare(Data_Version_text, test_version1)) = 0 Then
+            If String.Compare(Data_Version_text, "PDT415") = 0 Then
                 Variabili.Num_Programma = 15
             End If
-            If (String.Compare(Data_Version_text, test_version2)) = 0 Then
+            If String.Compare(Data_Version_text, "PDT409") = 0 Then
                 Variabili.Num_Programma = 18
             End If
-            If (String.Compare(Data_Version_text, test_version4)) = 0 Then
+            If String.Compare(Data_Version_text, "PDT417") = 0 Then
                 Variabili.Num_Programma = 18
             End If
-            If (String.Compare(Data_Version_text, test_version5)) = 0 Then
+            If String.Compare(Data_Version_text, "PDT418") = 0 Then
                 Variabili.Num_Programma = 18
             End If
-            If (String.Compare(Data_Version_text, test_version6)) = 0 Then
+            If String.Compare(Data_Version_text, "PDT419") = 0 Then
                 Variabili.Num_Programma = 19
             End If
-            If (String.Compare(Data_Version_text, test_version3)) = 0 Then
+            If String.Compare(Data_Version_text, "PDT411") = 0 Then
                 Variabili.Num_Programma = 11
             End If
             ' Num_Release stays 0 unless the model is in the 35001 family.

@@ -476,7 +476,7 @@ Module Variabili
         ' the first character is the high nibble. Pairs found nearer the end of the string get the
         ' larger weights, so the byte order is reversed. For example, "1234" gives 0x3412 = 13330,
         ' not 0x1234.
-        Dim num1, num2, y As String
+        Dim num1, num2 As String
         Dim Temp_Succ As Long
         Dim Temp_Prec As Long
         ' There are 33 slots, indices 0 to 32, and each pair uses two of them, so esa can have at
@@ -520,7 +520,6 @@ Module Variabili
                         Temp_Prec = 15
                     Case Else
                 End Select
-                Temp_Prec = Temp_Prec
             End If
 
             If (Asc(num1) >= 48) And (Asc(num1) <= 57) Then
