@@ -83,7 +83,7 @@ Partial Class CalibrationForm
     Friend WithEvents Ritardo As System.Windows.Forms.Label
     Friend WithEvents ValDivButton As System.Windows.Forms.Button
     Friend WithEvents ComboBoxVD As System.Windows.Forms.ComboBox
-    Public WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Public WithEvents TextBoxDelay As System.Windows.Forms.TextBox
     Friend WithEvents ValDiv As System.Windows.Forms.Label
     Friend WithEvents FilterButton As System.Windows.Forms.Button
     Public WithEvents TextBoxFilter As System.Windows.Forms.TextBox

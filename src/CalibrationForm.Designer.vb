@@ -45,7 +45,7 @@ Partial Class CalibrationForm
         Me.TextBoxFS = New System.Windows.Forms.TextBox
         Me.NumOfChan = New System.Windows.Forms.Label
         Me.Datasheet = New System.Windows.Forms.TabPage
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.DefaultCalButton = New System.Windows.Forms.Button
         Me.Label13 = New System.Windows.Forms.Label
         Me.Label12 = New System.Windows.Forms.Label
         Me.Label11 = New System.Windows.Forms.Label
@@ -93,7 +93,7 @@ Partial Class CalibrationForm
         Me.Ritardo = New System.Windows.Forms.Label
         Me.ValDivButton = New System.Windows.Forms.Button
         Me.ComboBoxVD = New System.Windows.Forms.ComboBox
-        Me.TextBox2 = New System.Windows.Forms.TextBox
+        Me.TextBoxDelay = New System.Windows.Forms.TextBox
         Me.ValDiv = New System.Windows.Forms.Label
         Me.FilterButton = New System.Windows.Forms.Button
         Me.TextBoxFilter = New System.Windows.Forms.TextBox
@@ -676,7 +676,7 @@ Partial Class CalibrationForm
         'Datasheet
         '
         Me.Datasheet.BackColor = System.Drawing.Color.FromArgb(CType(CType(175, Byte), Integer), CType(CType(175, Byte), Integer), CType(CType(175, Byte), Integer))
-        Me.Datasheet.Controls.Add(Me.Button1)
+        Me.Datasheet.Controls.Add(Me.DefaultCalButton)
         Me.Datasheet.Controls.Add(Me.Label13)
         Me.Datasheet.Controls.Add(Me.Label12)
         Me.Datasheet.Controls.Add(Me.Label11)
@@ -721,18 +721,18 @@ Partial Class CalibrationForm
         Me.Datasheet.TabIndex = 1
         Me.Datasheet.Text = "Data Sheet Calib."
         '
-        'Button1
+        'DefaultCalButton
         '
-        Me.Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(76, Byte), Integer), CType(CType(155, Byte), Integer), CType(CType(201, Byte), Integer))
-        Me.Button1.FlatAppearance.BorderSize = 0
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Location = New System.Drawing.Point(96, 213)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(99, 23)
-        Me.Button1.TabIndex = 128
-        Me.Button1.Text = "Default Calibr."
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.DefaultCalButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(76, Byte), Integer), CType(CType(155, Byte), Integer), CType(CType(201, Byte), Integer))
+        Me.DefaultCalButton.FlatAppearance.BorderSize = 0
+        Me.DefaultCalButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.DefaultCalButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DefaultCalButton.Location = New System.Drawing.Point(96, 213)
+        Me.DefaultCalButton.Name = "DefaultCalButton"
+        Me.DefaultCalButton.Size = New System.Drawing.Size(99, 23)
+        Me.DefaultCalButton.TabIndex = 128
+        Me.DefaultCalButton.Text = "Default Calibr."
+        Me.DefaultCalButton.UseVisualStyleBackColor = False
         '
         'Label13
         '
@@ -1307,16 +1307,16 @@ Partial Class CalibrationForm
         Me.ComboBoxVD.Size = New System.Drawing.Size(75, 24)
         Me.ComboBoxVD.TabIndex = 32
         '
-        'TextBox2
+        'TextBoxDelay
         '
-        Me.TextBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox2.ForeColor = System.Drawing.Color.Black
-        Me.TextBox2.Location = New System.Drawing.Point(111, 111)
-        Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(75, 22)
-        Me.TextBox2.TabIndex = 35
-        Me.TextBox2.TabStop = False
-        Me.TextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TextBoxDelay.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBoxDelay.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxDelay.Location = New System.Drawing.Point(111, 111)
+        Me.TextBoxDelay.Name = "TextBoxDelay"
+        Me.TextBoxDelay.Size = New System.Drawing.Size(75, 22)
+        Me.TextBoxDelay.TabIndex = 35
+        Me.TextBoxDelay.TabStop = False
+        Me.TextBoxDelay.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'ValDiv
         '
@@ -1755,7 +1755,7 @@ Partial Class CalibrationForm
         Me.PanelSettings.Controls.Add(Me.Label16)
         Me.PanelSettings.Controls.Add(Me.Canale)
         Me.PanelSettings.Controls.Add(Me.DelayButton)
-        Me.PanelSettings.Controls.Add(Me.TextBox2)
+        Me.PanelSettings.Controls.Add(Me.TextBoxDelay)
         Me.PanelSettings.Controls.Add(Me.ValDiv)
         Me.PanelSettings.Controls.Add(Me.Ritardo)
         Me.PanelSettings.Controls.Add(Me.ValDivButton)

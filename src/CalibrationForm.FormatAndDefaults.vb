@@ -16,7 +16,7 @@ Partial Public Class CalibrationForm
     ''' Overwrites whatever the user typed in all eight channels without asking. Each channel
     ''' gets the same three defaults, so the channels come out identical.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub DefaultCalButton_Click(sender As Object, e As EventArgs) Handles DefaultCalButton.Click
         ' The defaults are written as text. The capacity is a whole number, and the other two
         ' values keep four decimal places with a point as separator.
         TextCapac1.Text = "200000"

@@ -348,7 +348,7 @@ Partial Public Class CalibrationForm
             ' A delay of 0 falls back to 200 ms, because the timer cannot run with a zero
             ' interval.
             If Variabili.Delay_load = 0 Then Variabili.Delay_load = 200
-            Me.TextBox2.Text = Str(Variabili.Delay_load)
+            Me.TextBoxDelay.Text = Str(Variabili.Delay_load)
             Me.Timer1.Interval = CInt(Variabili.Delay_load)
 
             'inizializza text di calibratura
@@ -517,14 +517,14 @@ Partial Public Class CalibrationForm
 
     Private Sub DelayButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelayButton.Click
         Try
-            Variabili.Delay_load = Me.TextBox2.Text
+            Variabili.Delay_load = Me.TextBoxDelay.Text
             ' A zero delay becomes 1 ms, because Timer.Interval rejects values below 1.
             If Variabili.Delay_load = 0 Then Variabili.Delay_load = 1
             Me.Timer1.Interval = CInt(Variabili.Delay_load)
         Catch ex As Exception
             ' Text that is not a number, or a negative delay, leaves the delay as it was.
             Variabili.Delay_load = Me.Timer1.Interval
-            Me.TextBox2.Text = Str(Variabili.Delay_load)
+            Me.TextBoxDelay.Text = Str(Variabili.Delay_load)
         End Try
     End Sub
 
@@ -751,7 +751,7 @@ Partial Public Class CalibrationForm
         Variabili.flag_operazione = Variabili.SET_DIMENSIONI
     End Sub
 
-    Private Sub FrmJBOX_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub CalibrationForm_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The watcher may never have been created, so it is checked before being stopped.
         If _deviceWatcher IsNot Nothing Then _deviceWatcher.Stop()
     End Sub

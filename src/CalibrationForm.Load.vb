@@ -55,14 +55,14 @@ Partial Public Class CalibrationForm
     ''' Any error while closing the port is ignored, so closing the form is never blocked by a
     ''' port that has already gone.
     ''' </summary>
-    Private Sub FrmJBOX_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub CalibrationForm_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             SerialPort1.Close()
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub FrmJBOX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CalibrationForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The USB watcher is started before the language setup and the device exchange, so
         ' plug events can arrive while the form is still loading.
         AddUSBHandler()
@@ -126,7 +126,7 @@ Partial Public Class CalibrationForm
             Butt_ProgIP.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
             SetFormat.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
             SetBaud.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
-            Button1.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
+            DefaultCalButton.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
 
             CalButton.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)
             LoadButton.BackColor = Color.FromArgb(Variabili.Colori(2).C1, Variabili.Colori(2).C2, Variabili.Colori(2).C3)

@@ -35,7 +35,7 @@ Partial Public Class CalibrationForm
     Friend WithEvents SetFormat As System.Windows.Forms.Button
     Friend WithEvents ComboFormat As System.Windows.Forms.ComboBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents DefaultCalButton As System.Windows.Forms.Button
     Friend WithEvents Datasheet As System.Windows.Forms.TabPage
     ''' <summary>
     ''' Unlike the controls, this is not WithEvents, so Handles clauses cannot bind to it and

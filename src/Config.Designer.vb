@@ -49,7 +49,7 @@ Partial Class Config
         Me.ButtonSpan3 = New System.Windows.Forms.Button
         Me.ButtonSpan2 = New System.Windows.Forms.Button
         Me.ButtonSpan1 = New System.Windows.Forms.Button
-        Me.Button8 = New System.Windows.Forms.Button
+        Me.SaveCloseButton = New System.Windows.Forms.Button
         Me.ButtonZero8 = New System.Windows.Forms.Button
         Me.ButtonZero7 = New System.Windows.Forms.Button
         Me.ButtonZero6 = New System.Windows.Forms.Button
@@ -95,7 +95,7 @@ Partial Class Config
         Me.Panel.Controls.Add(Me.ButtonSpan3)
         Me.Panel.Controls.Add(Me.ButtonSpan2)
         Me.Panel.Controls.Add(Me.ButtonSpan1)
-        Me.Panel.Controls.Add(Me.Button8)
+        Me.Panel.Controls.Add(Me.SaveCloseButton)
         Me.Panel.Controls.Add(Me.ButtonZero8)
         Me.Panel.Controls.Add(Me.ButtonZero7)
         Me.Panel.Controls.Add(Me.ButtonZero6)
@@ -462,21 +462,21 @@ Partial Class Config
         Me.ButtonSpan1.Text = "Span"
         Me.ButtonSpan1.UseVisualStyleBackColor = False
         '
-        'Button8
+        'SaveCloseButton
         '
-        Me.Button8.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Button8.BackColor = System.Drawing.Color.FromArgb(CType(CType(76, Byte), Integer), CType(CType(155, Byte), Integer), CType(CType(201, Byte), Integer))
-        Me.Button8.DialogResult = System.Windows.Forms.DialogResult.No
-        Me.Button8.FlatAppearance.BorderSize = 0
-        Me.Button8.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button8.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button8.ForeColor = System.Drawing.Color.White
-        Me.Button8.Location = New System.Drawing.Point(72, 479)
-        Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(130, 25)
-        Me.Button8.TabIndex = 1
-        Me.Button8.Text = "Close"
-        Me.Button8.UseVisualStyleBackColor = False
+        Me.SaveCloseButton.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.SaveCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(76, Byte), Integer), CType(CType(155, Byte), Integer), CType(CType(201, Byte), Integer))
+        Me.SaveCloseButton.DialogResult = System.Windows.Forms.DialogResult.No
+        Me.SaveCloseButton.FlatAppearance.BorderSize = 0
+        Me.SaveCloseButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.SaveCloseButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SaveCloseButton.ForeColor = System.Drawing.Color.White
+        Me.SaveCloseButton.Location = New System.Drawing.Point(72, 479)
+        Me.SaveCloseButton.Name = "SaveCloseButton"
+        Me.SaveCloseButton.Size = New System.Drawing.Size(130, 25)
+        Me.SaveCloseButton.TabIndex = 1
+        Me.SaveCloseButton.Text = "Close"
+        Me.SaveCloseButton.UseVisualStyleBackColor = False
         '
         'ButtonZero8
         '
@@ -639,7 +639,7 @@ Partial Class Config
     Friend WithEvents ButtonSpan3 As System.Windows.Forms.Button
     Friend WithEvents ButtonSpan2 As System.Windows.Forms.Button
     Friend WithEvents ButtonSpan1 As System.Windows.Forms.Button
-    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents SaveCloseButton As System.Windows.Forms.Button
     Friend WithEvents ButtonZero8 As System.Windows.Forms.Button
     Friend WithEvents ButtonZero7 As System.Windows.Forms.Button
     Friend WithEvents ButtonZero6 As System.Windows.Forms.Button

@@ -61,7 +61,7 @@ Public Class Config
             Butt_Ethercat.BackColor = Color.FromArgb(Colori(2).C1, Colori(2).C2, Colori(2).C3)
             Butt_Ethernet.BackColor = Color.FromArgb(Colori(2).C1, Colori(2).C2, Colori(2).C3)
 
-            Button8.BackColor = Color.FromArgb(Colori(2).C1, Colori(2).C2, Colori(2).C3)
+            SaveCloseButton.BackColor = Color.FromArgb(Colori(2).C1, Colori(2).C2, Colori(2).C3)
         End If
 
 
@@ -89,7 +89,7 @@ Public Class Config
 
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+    Private Sub SaveCloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveCloseButton.Click
         flag_operazione = SAVE_ZERO_SPAN
         Me.Close()
     End Sub

@@ -86,7 +86,7 @@ Public Class CalibrationTests
     Public Sub Default_fills_the_sheet_and_the_35001_family_calibrates_every_channel_alike()
         SetInput("0.5", "1.0", "1.5", "2.0")
         Connected(Sub(calibration)
-                      Operate(Enabled(calibration, calibration.Datasheet).Button1)
+                      Operate(Enabled(calibration, calibration.Datasheet).DefaultCalButton)
                       Assert.Equal("-0.5000", calibration.TextZero8.Text)
                       Assert.True(Pump(Function() calibration.Peso1.Text = "100000"))
                       Assert.Equal("250000", calibration.Peso4.Text)

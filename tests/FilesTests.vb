@@ -51,7 +51,7 @@ Public Class FilesTests
                       Operate(calibration.FineButton)
                       Assert.False(calibration.SetChButton.Visible)
                       Assert.True(Pump(Function() calibration.TextBoxMem.Text = "Saves performed: 1"))
-                      InService(Sub(service) Operate(service.Button8))
+                      InService(Sub(service) Operate(service.SaveCloseButton))
                       Assert.True(Pump(Function() calibration.TextBoxMem.Text = "Saves performed: 2"))
                   End Sub)
     End Sub

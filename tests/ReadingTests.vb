@@ -136,13 +136,13 @@ Public Class ReadingTests
     <Fact>
     Public Sub Set_delay_sets_the_poll_interval()
         Connected(Sub(calibration)
-                      calibration.TextBox2.Text = "450"
+                      calibration.TextBoxDelay.Text = "450"
                       calibration.DelayButton.PerformClick()
                       Assert.Equal(450, calibration.Timer1.Interval)
-                      calibration.TextBox2.Text = "abc"
+                      calibration.TextBoxDelay.Text = "abc"
                       calibration.DelayButton.PerformClick()
                       Assert.Equal(450, calibration.Timer1.Interval)
-                      Assert.Equal(" 450", calibration.TextBox2.Text)
+                      Assert.Equal(" 450", calibration.TextBoxDelay.Text)
                   End Sub)
     End Sub
 
