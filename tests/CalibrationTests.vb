@@ -1,5 +1,5 @@
 ''' <summary>
-''' The calibration jobs against the device stand-in (four channels, division 1, each channel at
+''' Calibration against the device stand-in (four channels, division 1, each channel at
 ''' start: zero 0, 2 mV/V at full scale, capacity 200000).
 ''' </summary>
 Public Class CalibrationTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The reading jobs, through SelectCom and CalibrationForm as a user joins them, against the
+''' Reading, through SelectCom and CalibrationForm as a user joins them, against the
 ''' junction box stand-in (model P35001, release 12, four channels, division 1; PDT411 on a
 ''' second port).
 ''' </summary>

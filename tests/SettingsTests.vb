@@ -1,5 +1,5 @@
 ''' <summary>
-''' The settings jobs: each Set button posts its operation, Timer1_Tick sends it through Protocollo,
+''' The settings: each Set button posts its operation, Timer1_Tick sends it through Protocollo,
 ''' and the device stand-in reports the value back; the service dialog's fieldbus and counter reset.
 ''' </summary>
 Public Class SettingsTests
