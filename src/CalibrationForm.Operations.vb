@@ -596,8 +596,8 @@ Partial Public Class CalibrationForm
                         SerialPort1.Open() ' apertura della porta
                     End If
 
-                    ' Imp_Asci_485 is sent only after Imp_Compatib succeeds. Compatib_Read is
-                    ' updated only when both writes succeed.
+                    ' Imp_Asci_485 is sent only after Imp_Compatib succeeds; when both succeed,
+                    ' Compatib_Read takes the new index, and a refusal reads it back from the device.
                     If Protocollo.Imp_Compatib(SerialPort1, Timer2, indice_compatib) = True Then
                         If Protocollo.Imp_Asci_485(SerialPort1, Timer2, indice_compatib) = True Then
                             Variabili.Compatib_Read = indice_compatib
