@@ -1001,7 +1001,7 @@ Partial Public Class CalibrationForm
                         Timer1.Start()
                     End If
                 Case Variabili.EXIT_AND_SAVE
-                    'gestione passaggio a modo bootloader
+                    'gestione salvataggio e uscita
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then SerialPort1.Open()    ' apertura della porta
                     If Protocollo.Save_Dati(SerialPort1, Timer2) = True Then
