@@ -49,8 +49,8 @@ Partial Public Class CalibrationForm
 
         ' Only program 35001 at release 10 or higher gets TARA_DEFAULT. Every other program,
         ' and 35001 below release 10, gets TARA_SHEET. For example, program 35001 release 9
-        ' gives TARA_SHEET, and release 10 gives TARA_DEFAULT. VB's And evaluates both sides, which costs nothing with
-        ' these two plain comparisons.
+        ' gives TARA_SHEET, and release 10 gives TARA_DEFAULT. VB's And evaluates both sides,
+        ' which costs nothing with these two plain comparisons.
         If Num_Programma = 35001 And Num_Release >= 10 Then
             ' The flag is set only after all 24 boxes hold their defaults. The handler sends
             ' nothing itself; it only leaves the operation code in flag_operazione.

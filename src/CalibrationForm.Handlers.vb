@@ -174,8 +174,8 @@ Partial Public Class CalibrationForm
         ' TestoDisconetti exactly for the disconnect branch to run.
         If Me.DisconnectButton.Text = Variabili.TestoDisconetti Then
             Me.DisconnectButton.Text = Variabili.TestoConnetti
-            ' DISCONNECT_OPERATION asks for disconnection. Reconnecting clears the request and restarts the
-            ' Timer1 polling.
+            ' DISCONNECT_OPERATION asks for disconnection. Reconnecting clears the request and
+            ' restarts the Timer1 polling.
             Variabili.flag_operazione = Variabili.DISCONNECT_OPERATION
         Else
             Me.DisconnectButton.Text = Variabili.TestoDisconetti
@@ -548,8 +548,8 @@ Partial Public Class CalibrationForm
             OpenFile.ShowDialog()
             Variabili.FileOpen = OpenFile.FileName
             If Variabili.FileOpen <> Nothing Then
-                ' The line count is reset before LOAD_CONFIGURATION, so loading starts from the first line
-                ' of the chosen file.
+                ' The line count is reset before LOAD_CONFIGURATION, so loading starts from the first
+                ' line of the chosen file.
                 Variabili.Numero_Righe = 0
                 Variabili.flag_operazione = Variabili.LOAD_CONFIGURATION
             End If
